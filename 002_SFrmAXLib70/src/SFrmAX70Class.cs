@@ -96,5 +96,7 @@ namespace SFrmAXLib70
         [System.Runtime.InteropServices.DispId(-552)]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern void AboutBox();
+
+        public virtual extern event _DSFrmAXEvents_HotSyncStatusEventHandler HotSyncStatus;
     }
 }

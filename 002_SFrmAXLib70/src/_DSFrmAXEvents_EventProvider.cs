@@ -18,7 +18,7 @@ namespace SFrmAXLib70
 
         public void Dispose()
         {
-            this.Finalize();
+            this.Release();
             GC.SuppressFinalize(this);
         }
 
