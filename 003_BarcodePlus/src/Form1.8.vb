@@ -358,7 +358,7 @@ Partial Friend Class Form1
 
     Private Sub GetTables_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles GetTables.MouseHover
         Try
-            GetTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Large_OnA.gif")
+            GetTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Large_OnA.gif")
             ' "top" makes the next timer tick start the animation at frame A.
             spin = "top"
         Catch ex As Exception
@@ -367,7 +367,7 @@ Partial Friend Class Form1
     End Sub
     Private Sub GetTables_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles GetTables.MouseLeave
         Try
-            GetTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Large_Off.gif")
+            GetTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Large_Off.gif")
             ' "off" stops the timer from changing the images.
             spin = "off"
         Catch ex As Exception
@@ -376,7 +376,7 @@ Partial Friend Class Form1
     End Sub
     Private Sub SendTables_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles SendTables.MouseHover
         Try
-            SendTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnA.gif")
+            SendTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnA.gif")
             spin = "top"
         Catch ex As Exception
             ReportErrors("Main", "SendTables_MouseHover", ex.Message)
@@ -384,7 +384,7 @@ Partial Friend Class Form1
     End Sub
     Private Sub SendTables_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles SendTables.MouseLeave
         Try
-            SendTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_Off.gif")
+            SendTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_Off.gif")
             spin = "off"
         Catch ex As Exception
             ReportErrors("Main", "SendTables_MouseLeave", ex.Message)
@@ -394,7 +394,7 @@ Partial Friend Class Form1
     End Sub
     Private Sub SendTables2_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles SendTables2.MouseHover
         Try
-            SendTables2.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnA.gif")
+            SendTables2.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnA.gif")
             spin = "top"
         Catch ex As Exception
             ReportErrors("Main", "SendTables2_MouseHover", ex.Message)
@@ -402,7 +402,7 @@ Partial Friend Class Form1
     End Sub
     Private Sub SendTables2_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles SendTables2.MouseLeave
         Try
-            SendTables2.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_Off.gif")
+            SendTables2.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_Off.gif")
             spin = "off"
         Catch ex As Exception
             ReportErrors("Main", "SendTables2_MouseLeave", ex.Message)
@@ -414,44 +414,44 @@ Partial Friend Class Form1
             ' Eight ticks make one full turn. Any other value, such as "off", matches no branch,
             ' so the images stay as the MouseLeave handler left them.
             If spin = "top" Then
-                GetTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Large_OnA.gif")
-                SendTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnA.gif")
-                SendTables2.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnA.gif")
+                GetTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Large_OnA.gif")
+                SendTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnA.gif")
+                SendTables2.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnA.gif")
                 spin = "1"
             ElseIf spin = "1" Then
-                GetTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Large_OnB.gif")
-                SendTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnB.gif")
-                SendTables2.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnB.gif")
+                GetTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Large_OnB.gif")
+                SendTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnB.gif")
+                SendTables2.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnB.gif")
                 spin = "2"
             ElseIf spin = "2" Then
-                GetTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Large_OnC.gif")
-                SendTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnC.gif")
-                SendTables2.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnC.gif")
+                GetTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Large_OnC.gif")
+                SendTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnC.gif")
+                SendTables2.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnC.gif")
                 spin = "3"
             ElseIf spin = "3" Then
-                GetTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Large_OnD.gif")
-                SendTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnD.gif")
-                SendTables2.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnD.gif")
+                GetTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Large_OnD.gif")
+                SendTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnD.gif")
+                SendTables2.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnD.gif")
                 spin = "4"
             ElseIf spin = "4" Then
-                GetTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Large_OnE.gif")
-                SendTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnE.gif")
-                SendTables2.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnE.gif")
+                GetTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Large_OnE.gif")
+                SendTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnE.gif")
+                SendTables2.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnE.gif")
                 spin = "5"
             ElseIf spin = "5" Then
-                GetTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Large_OnF.gif")
-                SendTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnF.gif")
-                SendTables2.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnF.gif")
+                GetTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Large_OnF.gif")
+                SendTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnF.gif")
+                SendTables2.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnF.gif")
                 spin = "6"
             ElseIf spin = "6" Then
-                GetTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Large_OnG.gif")
-                SendTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnG.gif")
-                SendTables2.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnG.gif")
+                GetTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Large_OnG.gif")
+                SendTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnG.gif")
+                SendTables2.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnG.gif")
                 spin = "7"
             ElseIf spin = "7" Then
-                GetTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Large_OnH.gif")
-                SendTables.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnH.gif")
-                SendTables2.Image = Image.FromFile(Application.StartupPath & "\Images\Synch_Small_OnH.gif")
+                GetTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Large_OnH.gif")
+                SendTables.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnH.gif")
+                SendTables2.Image = Image.FromFile(Application.StartupPath & "/Images/Synch_Small_OnH.gif")
                 ' Returning to "top" makes the next tick show frame A again, so the loop continues
                 ' while the pointer stays over a button.
                 spin = "top"

@@ -412,9 +412,9 @@ Partial Friend Class Form1
 
             ' A missing image file throws here and is reported by the handler below, which skips
             ' the view refresh.
-            SendTables2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Images\Synch_Small_Off.gif")
-            SendTables.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Images\Synch_Small_Off.gif")
-            GetTables.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Images\Synch_Large_Off.gif")
+            SendTables2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Images/Synch_Small_Off.gif")
+            SendTables.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Images/Synch_Small_Off.gif")
+            GetTables.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Images/Synch_Large_Off.gif")
 
             ' Only tab 1 shows group data. Before any import myGroup is empty, so the quantity
             ' view is shown.
@@ -465,7 +465,7 @@ Partial Friend Class Form1
         My.Settings.Delimiter = cmboDelimiter.Text
     End Sub
 
-    Private Sub TextBox1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub TextBox1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtImportMap.Validating
         Dim i As Integer
         Dim s As String = ""
         Dim sArray() As String
