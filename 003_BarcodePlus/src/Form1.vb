@@ -201,6 +201,35 @@ Partial Friend Class Form1
             daGroup4Cols = New User3ColsDataSetTableAdapters.SFTableTableAdapter
             dsTitle1 = New TitleInfoDataSet
             daTitle1 = New TitleInfoDataSetTableAdapters.SFTableTableAdapter
+            'Set paths for local databases
+            'TitleInfo
+            strTitleInfo = MyDataFolder & "TitleInfo.mdb"
+            ' The Data Source value is wrapped in quotes so that folder names containing spaces or
+            ' the + sign stay one value in the connection string.
+            daTitle1.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=""" & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Raltetec Software\Barcode+\TitleInfo.mdb"""
+            'Barcode database
+            strBarcode = MyDataFolder & "Barcode.mdb"
+            BarcodeAdapter1.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=""" & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Raltetec Software\Barcode+\Desktop_Barcode.mdb"""
+            'Plus database
+            strPlusCols = MyDataFolder & "PlusCols.mdb"
+            daGroup1Cols.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=""" & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Raltetec Software\Barcode+\PlusCols.mdb"""
+            strBarcodePlus = MyDataFolder & "Barcode+.mdb"
+            daGroup1.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=""" & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Raltetec Software\Barcode+\Desktop_Barcode+.mdb"""
+            'User1 database
+            strUser1Cols = MyDataFolder & "User1Cols.mdb"
+            daGroup2Cols.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=""" & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Raltetec Software\Barcode+\User1Cols.mdb"""
+            strUser1 = MyDataFolder & "User1.mdb"
+            daGroup2.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=""" & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Raltetec Software\Barcode+\Desktop_User1.mdb"""
+            'User2 database
+            strUser2Cols = MyDataFolder & "User2Cols.mdb"
+            daGroup3Cols.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=""" & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Raltetec Software\Barcode+\User2Cols.mdb"""
+            strUser2 = MyDataFolder & "User2.mdb"
+            daGroup3.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=""" & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Raltetec Software\Barcode+\Desktop_User2.mdb"""
+            'User3 database
+            strUser3Cols = MyDataFolder & "User3Cols.mdb"
+            daGroup4Cols.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=""" & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Raltetec Software\Barcode+\User3Cols.mdb"""
+            strUser3 = MyDataFolder & "User3.mdb"
+            daGroup4.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=""" & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Raltetec Software\Barcode+\Desktop_User3.mdb"""
 
             ' The column tables must be filled before they are bound to the grids further down.
             daGroup1Cols.Fill(dsGroup1Cols.SFTable)
