@@ -104,15 +104,12 @@ Namespace Global.System.Data.OleDb
         End Property
 
         ''' <summary>
-        ''' Hands the Jet SQL to SQLite: "DELETE * FROM" loses its star, and the ? parameters are
-        ''' bound by position, whatever their names, as OleDb binds them.
+        ''' Hands the Jet SQL to SQLite, where "DELETE * FROM" loses its star. SQLite binds the ?
+        ''' parameters by position, whatever their names, as OleDb does.
         ''' </summary>
         Private Function Prepared() As SqliteCommand
             Sql.CommandText = Regex.Replace(CommandText, "^\s*DELETE\s+\*\s+FROM\b", "DELETE FROM", RegexOptions.IgnoreCase)
             Sql.Connection = DirectCast(Connection, OleDbConnection).Db
-            For Each p As SqliteParameter In Sql.Parameters
-                p.ParameterName = Nothing
-            Next
             Return Sql
         End Function
 
