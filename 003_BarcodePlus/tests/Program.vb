@@ -1,0 +1,49 @@
+Imports BarcodePlus.My
+
+''' <summary>
+''' Starts the program's main window as My.Application does, on a data folder of its own, and
+''' closes it again. The test host is the process here, so the folder is seeded as the first start
+''' does from the Database folder beside the program (StartTests runs the real first start).
+''' </summary>
+Friend Class Program
+    Implements IDisposable
+
+    Public ReadOnly Home As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+    Public ReadOnly Form As Form1
+
+    Public Sub New()
+        ' ApplicationData follows XDG_CONFIG_HOME on this machine, so every test gets a new data
+        ' folder.
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Home)
+        Dim data As String = IO.Path.Combine(Home, "Raltetec Software", "Barcode+")
+        IO.Directory.CreateDirectory(data)
+        For Each file As String In IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Database"))
+            IO.File.Copy(file, IO.Path.Combine(data, IO.Path.GetFileName(file)))
+        Next
+        MyProject.Forms.Form1 = Nothing
+        Form = MyProject.Forms.Form1
+        Form.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public ReadOnly Property DataFolder As String
+        Get
+            Return Form.MyDataFolder.Replace("\", "/")
+        End Get
+    End Property
+
+    ''' <summary>Runs a job with its message boxes answered by the caption given.</summary>
+    Public Function Answering(ByVal caption As String, ByVal job As Action) As List(Of String)
+        Using dialogs = BarcodePlus.Dialogs.Pressing(caption)
+            job()
+            Return dialogs.Texts
+        End Using
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Close()
+        Form.Dispose()
+        Application.DoEvents()
+    End Sub
+
+End Class
