@@ -9,6 +9,14 @@ Namespace Global.AxMSComDlg
 
         Private m_OcxState As System.Windows.Forms.AxHost.State
 
+        ''' <summary>
+        ''' The ActiveX control has no window at run time; shown, the stand-in would sit over the
+        ''' tab headers of Form1 as a black square.
+        ''' </summary>
+        Public Sub New()
+            Visible = False
+        End Sub
+
         Public Property OcxState() As System.Windows.Forms.AxHost.State
             Get
                 Return m_OcxState

@@ -258,6 +258,14 @@ Partial Friend Class Form1
             ImportData.ImportDataSet = dataImport
 
             ImportData.ShowDialog(Me)
+            ' The dialog keeps its options in the settings. Configure shows the same options and
+            ' save_app_settings reads them back from there, so they are shown again here: Mono's
+            ' bindings do not follow a setting changed elsewhere, and chkRemoveQuotes has none.
+            chkImportOverwrite.Checked = My.Settings.ImportOverwrite
+            chkRemoveHeaders.Checked = My.Settings.RemoveHeaders
+            cmboDelimiter.Text = My.Settings.Delimiter
+            chkRemoveQuotes.Checked = My.Settings.RemoveQuotes
+            txtImportMap.Text = My.Settings.ImportMap
 
             If ImportData.SaveData = True Then
 

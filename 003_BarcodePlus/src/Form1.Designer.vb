@@ -599,7 +599,6 @@ Partial Class Form1
         'chkCSV
         '
         Me.chkCSV.Checked = Global.BarcodePlus.My.MySettings.Default.CSV
-        Me.chkCSV.CheckState = System.Windows.Forms.CheckState.Checked
         Me.chkCSV.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkCSV.Location = New System.Drawing.Point(16, 24)
         Me.chkCSV.Name = "chkCSV"

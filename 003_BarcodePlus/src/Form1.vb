@@ -283,7 +283,10 @@ Partial Friend Class Form1
             ' With AllowNull False the checkbox cycles only between True and False, with no null
             ' state.
             RequiredCol.AllowNull = False
-            RequiredCol.Width = 50
+            ' The three columns end a pixel short of the 256-pixel grid and its 35-pixel row
+            ' headers: Mono's DataGrid throws when a cell is selected in a last column that fills
+            ' the grid exactly.
+            RequiredCol.Width = 49
             ts1.GridColumnStyles.Add(RequiredCol)
             'Bind Form Level Data Grid control to Master Datagrid
             dgPlus.TableStyles.Add(ts1)
@@ -307,7 +310,7 @@ Partial Friend Class Form1
             RequiredCol2.MappingName = "Required"
             RequiredCol2.HeaderText = "Required"
             RequiredCol2.AllowNull = False
-            RequiredCol2.Width = 50
+            RequiredCol2.Width = 49
             ts2.GridColumnStyles.Add(RequiredCol2)
             'Bind Form Level Data Grid control to Master Datagrid
             dgUser1.TableStyles.Add(ts2)
@@ -330,7 +333,7 @@ Partial Friend Class Form1
             RequiredCol3.MappingName = "Required"
             RequiredCol3.HeaderText = "Required"
             RequiredCol3.AllowNull = False
-            RequiredCol3.Width = 50
+            RequiredCol3.Width = 49
             ts3.GridColumnStyles.Add(RequiredCol3)
             'Bind Form Level Data Grid control to Master Datagrid
             dgUser2.TableStyles.Add(ts3)
@@ -353,7 +356,7 @@ Partial Friend Class Form1
             RequiredCol4.MappingName = "Required"
             RequiredCol4.HeaderText = "Required"
             RequiredCol4.AllowNull = False
-            RequiredCol4.Width = 50
+            RequiredCol4.Width = 49
             ts4.GridColumnStyles.Add(RequiredCol4)
             'Bind Form Level Data Grid control to Master Datagrid
             dgUser3.TableStyles.Add(ts4)

@@ -7,6 +7,7 @@ Public NotInheritable Class Dialogs
 
     Private ReadOnly timer As New Timer With {.Interval = 50}
     Private ReadOnly seen As New HashSet(Of Form)
+    Private ReadOnly met As New HashSet(Of Form)
     Public ReadOnly Texts As New List(Of String)
 
     ''' <param name="answer">Gets each new window; returns True once it has answered it.</param>
@@ -17,7 +18,7 @@ Public NotInheritable Class Dialogs
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                        If f.Visible AndAlso Not seen.Contains(f) Then
-                                           Texts.Add(f.Text & ": " & String.Join(" ", AllControls(f).OfType(Of Label).Select(Function(l) l.Text)) & MessageText(f))
+                                           If met.Add(f) Then Texts.Add(f.Text & ": " & String.Join(" ", AllControls(f).OfType(Of Label).Select(Function(l) l.Text)) & MessageText(f))
                                            If answer(f) Then seen.Add(f)
                                        End If
                                    Next
@@ -28,6 +29,35 @@ Public NotInheritable Class Dialogs
     ''' <summary>Answers every window by pressing the button whose caption is given.</summary>
     Public Shared Function Pressing(ByVal caption As String) As Dialogs
         Return New Dialogs(Function(f) Press(f, caption))
+    End Function
+
+    ''' <summary>
+    ''' Answers as a user goes through a job, step by step: each step clicks the button or check
+    ''' box of its caption on the window that shows it enabled, after typing the text before a "|"
+    ''' into the window's first text box. The click is posted, so it may open a window of its own
+    ''' for the next steps; a window closing on a click is left alone.
+    ''' </summary>
+    Public Shared Function Script(ByVal ParamArray steps As String()) As Dialogs
+        Dim todo As New Queue(Of String)(steps)
+        Dim posted As Boolean = False
+        Return New Dialogs(Function(f)
+                               If posted OrElse todo.Count = 0 OrElse f.DialogResult <> DialogResult.None Then Return False
+                               Dim parts As String() = todo.Peek().Split("|"c)
+                               Dim button = AllControls(f).OfType(Of ButtonBase).FirstOrDefault(Function(b) b.Enabled AndAlso b.Text.Replace("&", "") = parts.Last())
+                               If button Is Nothing Then Return False
+                               todo.Dequeue()
+                               If parts.Length > 1 Then AllControls(f).First(Function(c) TypeOf c Is TextBox OrElse TypeOf c Is ComboBox AndAlso DirectCast(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = parts(0)
+                               posted = True
+                               f.BeginInvoke(New Action(Sub()
+                                                            posted = False
+                                                            If TypeOf button Is CheckBox Then
+                                                                DirectCast(button, CheckBox).Checked = Not DirectCast(button, CheckBox).Checked
+                                                            Else
+                                                                DirectCast(button, Button).PerformClick()
+                                                            End If
+                                                        End Sub))
+                               Return False
+                           End Function)
     End Function
 
     Public Shared Function Press(ByVal f As Form, ByVal caption As String) As Boolean

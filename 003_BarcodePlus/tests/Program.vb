@@ -32,6 +32,29 @@ Friend Class Program
         End Get
     End Property
 
+    ''' <summary>
+    ''' Clicks a button as a user does, on its own tab: PerformClick ignores a button not shown.
+    ''' </summary>
+    Public Sub Click(ByVal button As Button)
+        Dim page As Control = button
+        While Not TypeOf page Is TabPage
+            page = page.Parent
+        End While
+        Form.TabControl1.SelectedTab = DirectCast(page, TabPage)
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>The given columns of each row of a database in the data folder, joined by commas.</summary>
+    Public Function Table(ByVal database As String, ByVal columns As String) As String()
+        Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(DataFolder, database))
+            Dim rows As New DataTable
+            Using adapter As New Mono.Data.Sqlite.SqliteDataAdapter("SELECT " & columns & " FROM SFTable", connection)
+                adapter.Fill(rows)
+            End Using
+            Return rows.Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)).ToArray()
+        End Using
+    End Function
+
     ''' <summary>Runs a job with its message boxes answered by the caption given.</summary>
     Public Function Answering(ByVal caption As String, ByVal job As Action) As List(Of String)
         Using dialogs = BarcodePlus.Dialogs.Pressing(caption)
@@ -41,7 +64,7 @@ Friend Class Program
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Form.Close()
+        If Not Form.IsDisposed Then Form.Close()
         Form.Dispose()
         Application.DoEvents()
     End Sub
