@@ -1,12 +1,14 @@
 ' Stand-in for the installers that "Install Barcode+ To Scanner" starts: "Palm Install Files\Install
-' Palm Files.exe.lnk" and "CE Install Files\Barcode+ PPC Setup.exe" are both this program. Started
-' from a folder whose name holds "Palm", it installs to the Palm folder (SCANNER_PALM_DIR); else to
+' Palm Files.exe.lnk" and "CE Install Files\Barcode+ PPC Setup.exe" are both this program. Started by
+' a path that holds "Palm", it installs to the Palm folder (SCANNER_PALM_DIR); else to
 ' the Windows Mobile device folder (SCANNER_WINCE_DIR). What it installs is a placeholder of the
 ' scanner program, which cannot be had here.
 Module Installer
 
     Function Main() As Integer
-        Dim palm As Boolean = AppDomain.CurrentDomain.BaseDirectory.Contains("Palm")
+        ' The program's own path, as it was started: Mono takes the folder of a path written with
+        ' backslashes (as Form1 starts it) to be the one above, so BaseDirectory would not do.
+        Dim palm As Boolean = Reflection.Assembly.GetEntryAssembly().Location.Contains("Palm")
         Dim device As String = Environment.GetEnvironmentVariable(If(palm, "SCANNER_PALM_DIR", "SCANNER_WINCE_DIR"))
         If String.IsNullOrEmpty(device) OrElse Not IO.Directory.Exists(device) Then
             Console.Error.WriteLine("No " & If(palm, "Palm", "Windows Mobile") & " device connected.")
