@@ -22,6 +22,13 @@ namespace AxSFrmAXLib70 {
     public event _DSFrmAXEvents_HotSyncStatusEventHandler HotSyncStatus;
 
     /// <summary>
+    /// The control has no window at run time: shown, it would cover the first tab header.
+    /// </summary>
+    public AxSFrmAX70() {
+      this.Visible = false;
+    }
+
+    /// <summary>
     /// Persisted state of the control; the hosted control keeps none, so it is only held.
     /// </summary>
     [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
