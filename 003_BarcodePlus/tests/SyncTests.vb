@@ -103,8 +103,7 @@ Public Class SyncTests
 
     ''' <summary>Presses Synchronize on its tab; returns what the message boxes said.</summary>
     Private Shared Function Synchronize(ByVal program As Program) As String
-        program.Form.TabControl1.SelectedTab = program.Form.Synch
-        Return Answered(Sub() program.Form.GetTables.PerformClick())
+        Return Answered(Sub() program.Click(program.Form.GetTables))
     End Function
 
     ''' <summary>Runs a job with its message boxes answered Yes or OK; returns what they said.</summary>
@@ -138,8 +137,7 @@ Public Class SyncTests
 
                         Assert.Equal("", Synchronize(program))
 
-                        program.Form.TabControl1.SelectedTab = program.Form.View
-                        program.Form.btnBarcodeQty.PerformClick()
+                        program.Click(program.Form.btnBarcodeQty)
                         Dim shown As DataTable = DirectCast(program.Form.dgData.DataSource, DataTable)
                         Assert.Equal({"A1,2", "B2,6"}, shown.Rows.Cast(Of DataRow).Select(Function(r) r("ITEMNUMBER") & "," & r("QTY")))
                         Assert.Equal("A1,2 B2,6", Export(program, "Barcode-QTY.csv"))
@@ -183,9 +181,8 @@ Public Class SyncTests
                         IO.Directory.CreateDirectory(If(palm, folder, device))
                         program.Form.chkPalm.Checked = palm
                         program.Form.chkUpload.Checked = True
-                        program.Form.TabControl1.SelectedTab = program.Form.Group
 
-                        Assert.Contains("Update the scanner next?", Answered(Sub() program.Form.SendTables2.PerformClick()))
+                        Assert.Contains("Update the scanner next?", Answered(Sub() program.Click(program.Form.SendTables2)))
 
                         Assert.All(Settings, Sub(table) Assert.True(OnScanner(folder, table), table))
                         Assert.True(palm OrElse OnScanner(folder, "BARCODE"))
@@ -249,8 +246,7 @@ Public Class SyncTests
                         program.Form.chkOverwrite.Checked = True
 
                         Assert.Contains("Failure to connect to the Scanner", Synchronize(program))
-                        program.Form.TabControl1.SelectedTab = program.Form.Group
-                        Assert.Contains("Failure to connect to the PDA.", Answered(Sub() program.Form.SendTables2.PerformClick()))
+                        Assert.Contains("Failure to connect to the PDA.", Answered(Sub() program.Click(program.Form.SendTables2)))
 
                         Assert.False(IO.File.Exists(IO.Path.Combine(program.Home, "Barcode-QTY.csv")))
                         Assert.Equal({"A1", "C3"}, Barcodes(program))
