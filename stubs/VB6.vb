@@ -4,8 +4,8 @@
 Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
 
     ''' <summary>
-    ''' A list box that shows the subfolders of Path. Setting Path to a folder that does not exist
-    ''' throws, as the VB6 control does.
+    ''' A list box that shows each folder from the root down to Path, then the subfolders of Path.
+    ''' Setting Path to a folder that does not exist throws, as the VB6 control does.
     ''' </summary>
     Public Class DirListBox
         Inherits System.Windows.Forms.ListBox
@@ -22,6 +22,11 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
                 End If
                 m_Path = value
                 Items.Clear()
+                Dim parent As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(value)
+                While parent IsNot Nothing
+                    Items.Insert(0, parent.Name)
+                    parent = parent.Parent
+                End While
                 For Each folder As String In System.IO.Directory.GetDirectories(value)
                     Items.Add(System.IO.Path.GetFileName(folder))
                 Next

@@ -37,7 +37,8 @@ Public Class SettingsTests
             End Using
             Assert.Equal(folder, MySettings.Default.MyPath)
             Assert.Equal(folder, program.Form.lblConfigPath.Text)
-            Assert.Equal({"March"}, program.Form.DirListBox1.Items.Cast(Of String)())
+            ' The folders from the root down to the location, then its subfolders.
+            Assert.Equal({"/"}.Concat(folder.Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)).Concat({"March"}), program.Form.DirListBox1.Items.Cast(Of String)())
         End Using
     End Sub
 
