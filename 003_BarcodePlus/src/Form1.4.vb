@@ -112,14 +112,20 @@ Partial Friend Class Form1
         ' Each file is opened for Input and closed straight away only to confirm it exists. A
         ' missing file raises an error and jumps to MyError before any sync is queued. File number
         ' 2 is reused because every open is closed before the next one.
+        GetList = New String() {strBarcode, strBarcodePlus, strUser1, strUser2, strUser3}
+        FileCntr = 0
         FileOpen(2, strBarcode, OpenMode.Input)
         FileClose(2)
+        FileCntr = 1
         FileOpen(2, strBarcodePlus, OpenMode.Input)
         FileClose(2)
+        FileCntr = 2
         FileOpen(2, strUser1, OpenMode.Input)
         FileClose(2)
+        FileCntr = 3
         FileOpen(2, strUser2, OpenMode.Input)
         FileClose(2)
+        FileCntr = 4
         FileOpen(2, strUser3, OpenMode.Input)
         FileClose(2)
 
@@ -147,22 +153,32 @@ MyError:
 
             ' This is the same existence check as in myGetTablesPalm, covering the files the send
             ' chain copies. Any missing file goes to the Catch before Synchronizing is set.
+            SendList = New String() {strPlusCols, strUser1Cols, strUser2Cols, strUser3Cols, strTitleInfo, strBarcodePlus, strUser1, strUser2, strUser3}
+            FileCntr = 0
             FileOpen(2, strPlusCols, OpenMode.Input)
             FileClose(2)
+            FileCntr = 1
             FileOpen(2, strUser1Cols, OpenMode.Input)
             FileClose(2)
+            FileCntr = 2
             FileOpen(2, strUser2Cols, OpenMode.Input)
             FileClose(2)
+            FileCntr = 3
             FileOpen(2, strUser3Cols, OpenMode.Input)
             FileClose(2)
+            FileCntr = 4
             FileOpen(2, strTitleInfo, OpenMode.Input)
             FileClose(2)
+            FileCntr = 5
             FileOpen(2, strBarcodePlus, OpenMode.Input)
             FileClose(2)
+            FileCntr = 6
             FileOpen(2, strUser1, OpenMode.Input)
             FileClose(2)
+            FileCntr = 7
             FileOpen(2, strUser2, OpenMode.Input)
             FileClose(2)
+            FileCntr = 8
             FileOpen(2, strUser3, OpenMode.Input)
             FileClose(2)
 
