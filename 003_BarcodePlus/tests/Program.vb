@@ -8,6 +8,17 @@ Imports BarcodePlus.My
 Friend Class Program
     Implements IDisposable
 
+    ''' <summary>
+    ''' Application.StartupPath is the folder of the process's first argument. The test host is
+    ''' started from the SDK's folder, so that argument is made the program beside the tests, where
+    ''' its images and installers lie, as when it is started itself.
+    ''' </summary>
+    Private Declare Function mono_runtime_set_main_args Lib "__Internal" (ByVal argc As Integer, ByVal argv As String()) As Integer
+
+    Shared Sub New()
+        mono_runtime_set_main_args(1, {IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BarcodePlus.exe")})
+    End Sub
+
     Public ReadOnly Home As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
     Public ReadOnly Form As Form1
 

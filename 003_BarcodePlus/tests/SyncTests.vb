@@ -254,6 +254,23 @@ Public Class SyncTests
                     End Sub)
     End Sub
 
+    ''' <summary>A transfer table missing from the data folder stops both Palm jobs before the HotSync, with a message naming it.</summary>
+    <Fact>
+    Public Sub A_transfer_table_missing_from_the_data_folder_stops_the_Palm_jobs()
+        WithScanner(Sub(program, device)
+                        Dim palm As String = Tables(device, True)
+                        IO.Directory.CreateDirectory(palm)
+                        program.Form.chkPalm.Checked = True
+                        IO.File.Delete(IO.Path.Combine(program.DataFolder, "User1.mdb"))
+                        Dim message As String = "Cannot open " & program.Form.strUser1 & vbCrLf & "Transfer aborted."
+
+                        Assert.Contains(message, Synchronize(program))
+                        Assert.Contains(message, Answered(Sub() program.Click(program.Form.SendTables2)))
+
+                        Assert.Empty(IO.Directory.GetFiles(palm))
+                    End Sub)
+    End Sub
+
     ''' <summary>A table missing on the scanner stops the sync before the merge: the desktop keeps its data.</summary>
     <Theory>
     <InlineData(False, "ERROR: Please make sure Barcode+ is installed and is not running on the Scanner.")>
@@ -268,6 +285,38 @@ Public Class SyncTests
                         Assert.Contains(message, Synchronize(program))
 
                         Assert.Equal({"A1", "C3"}, Barcodes(program))
+                    End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Install Barcode+ To Scanner: after its warning, each item starts its installer, which puts the
+    ''' scanner program on its device; with no device folder nothing is installed.
+    ''' </summary>
+    <Fact>
+    Public Sub Install_to_the_scanner_puts_the_scanner_program_on_each_device()
+        WithScanner(Sub(program, device)
+                        Dim install As Func(Of String) = Function() Answered(Sub()
+                                                                                 program.Form.MenuItem2.PerformClick()
+                                                                                 program.Form.MenuItem3.PerformClick()
+                                                                             End Sub)
+                        Dim warnings As String = install()
+                        Assert.Contains("install Barcode+ to a Palm device", warnings)
+                        Assert.Contains("install Barcode+ to a Win CE device", warnings)
+
+                        ' The installers started above see no device; these see the new folders.
+                        Dim connected As String = device & "-connected"
+                        Environment.SetEnvironmentVariable("SCANNER_WINCE_DIR", connected)
+                        Environment.SetEnvironmentVariable("SCANNER_PALM_DIR", Tables(connected, True))
+                        IO.Directory.CreateDirectory(Tables(connected, True))
+                        install()
+                        Dim installed As String() = {IO.Path.Combine(Tables(connected, True), "Barcode+.prc"), IO.Path.Combine(Tables(connected, False), "Barcode+.exe")}
+                        Dim deadline As Date = Now.AddSeconds(30)
+                        While Not installed.All(AddressOf IO.File.Exists) AndAlso Now < deadline
+                            Threading.Thread.Sleep(100)
+                        End While
+
+                        Assert.All(installed, Sub(file) Assert.True(IO.File.Exists(file), file))
+                        Assert.False(IO.Directory.Exists(device))
                     End Sub)
     End Sub
 
