@@ -309,6 +309,7 @@ MyError:
                     ' SynchState is already 12 at this point. The finished event for this Barcode
                     ' copy therefore triggers the Barcode+ copy next.
                     SatForms.CopyTableToPalmPilot(strBarcode, CreatorID, "SDDI_PalmDB.dll", 0, VersionMajor, VersionMinor)
+                    Exit Sub
                 End If
 
                 If SynchState = 12 Then
@@ -448,6 +449,8 @@ MyError:
 
         Catch ex As Exception
             ReportErrors("Main", "Update_Desktop_Data", ex.Message)
+            ' The rows queued in memory and not saved are dropped again.
+            Load_DataSets()
         End Try
     End Sub
 
@@ -476,6 +479,8 @@ MyError:
 
         Catch ex As Exception
             ReportErrors("Main", "Apppend_Device_Data", ex.Message)
+            ' The rows appended in memory and not saved are dropped again.
+            Load_DataSets()
         End Try
     End Sub
 End Class

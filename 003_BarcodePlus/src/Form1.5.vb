@@ -156,14 +156,16 @@ Partial Friend Class Form1
             Next
 
         Catch genEx As Exception
-            ' An exception stops the loop. Rows processed before it keep their updates, and their
-            ' queued new rows stay in dsData.
+            ' An exception stops the loop. Rows processed before it keep their updates. The
+            ' exception goes on to the caller, so the new rows queued in dsData are not saved.
             Call ReportErrors("Main", "Update_Data", genEx.Message)
+            If cn IsNot Nothing Then cn.Dispose()
+            Throw
         End Try
     End Sub
     ''' <summary>
     ''' Appends every imported row with no duplicate check. Nothing is saved until the adapter
-    ''' Update runs.
+    ''' Update runs; a row that fails goes on to the caller, which then saves none of them.
     ''' </summary>
     Private Sub Merge_Device_Data(ByRef dsData As DataSet, ByRef dtImport As DataTable)
         Dim i As Integer
@@ -197,6 +199,7 @@ Partial Friend Class Form1
 
         Catch genEx As Exception
             Call ReportErrors("Main", "Merge_Device_Data", genEx.Message)
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -238,9 +241,15 @@ Partial Friend Class Form1
         'This sub overwrites the desktops data with the PDA data
 
         Try
-            ' These steps run in order with no transaction: each adapter's DeleteQuery, then the
-            ' device rows appended in memory, then Update. A failure stops the sequence, and steps
-            ' already run stay in the database.
+            ' These steps run in order with no transaction: the device rows appended in memory,
+            ' then each adapter's DeleteQuery and Update. A failure stops the sequence, and steps
+            ' already run stay in the database; a device row that fails stops it before any delete.
+            Merge_Device_Data(Barcode_Dataset1, dtBarcode)
+            Merge_Device_Data(dsGroup1, dtBarcodePlus)
+            Merge_Device_Data(dsGroup2, dtUser1)
+            Merge_Device_Data(dsGroup3, dtUser2)
+            Merge_Device_Data(dsGroup4, dtUser3)
+
             BarcodeAdapter1.DeleteQuery()
             BarcodeAdapter1.Update(Barcode_Dataset1)
 
@@ -253,12 +262,6 @@ Partial Friend Class Form1
             daGroup4.DeleteQuery()
             daGroup4.Update(dsGroup4)
 
-            Merge_Device_Data(Barcode_Dataset1, dtBarcode)
-            Merge_Device_Data(dsGroup1, dtBarcodePlus)
-            Merge_Device_Data(dsGroup2, dtUser1)
-            Merge_Device_Data(dsGroup3, dtUser2)
-            Merge_Device_Data(dsGroup4, dtUser3)
-
             BarcodeAdapter1.Update(Barcode_Dataset1)
             daGroup1.Update(dsGroup1)
             daGroup2.Update(dsGroup2)
@@ -268,6 +271,8 @@ Partial Friend Class Form1
 
         Catch genEx As Exception
             Call ReportErrors("Main", "Overwrite_Desktop_Data", genEx.Message)
+            ' The rows appended in memory and not saved are dropped again.
+            Load_DataSets()
         End Try
 
 

@@ -281,9 +281,8 @@ Partial Friend Class Form1
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' LoadBarcodeGrid refills with ClearBeforeFill, so pending edits are saved first or they
-        ' would be discarded.
-        If Check_For_Changes() Then Save_Edits()
-        LoadBarcodeGrid()
+        ' would be discarded. If they cannot be saved, the grid keeps them.
+        If Not Check_For_Changes() OrElse Save_Edits() Then LoadBarcodeGrid()
         Me.Cursor = System.Windows.Forms.Cursors.Default
 
     End Sub
@@ -378,8 +377,11 @@ Partial Friend Class Form1
 
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             ' Fill below clears the table first, so unsaved edits must be written before it or
-            ' they are lost.
-            If Check_For_Changes() Then Save_Edits()
+            ' they are lost. If they cannot be saved, the grid keeps them.
+            If Check_For_Changes() AndAlso Not Save_Edits() Then
+                Me.Cursor = System.Windows.Forms.Cursors.Default
+                Exit Sub
+            End If
 
             GroupBox4.Text = "View " & Trim(Plus.Text) & " Data Files"
 
@@ -524,8 +526,11 @@ Partial Friend Class Form1
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             ' Fill below clears the table first, so unsaved edits must be written before it or
-            ' they are lost.
-            If Check_For_Changes() Then Save_Edits()
+            ' they are lost. If they cannot be saved, the grid keeps them.
+            If Check_For_Changes() AndAlso Not Save_Edits() Then
+                Me.Cursor = System.Windows.Forms.Cursors.Default
+                Exit Sub
+            End If
 
             GroupBox4.Text = "View " & Trim(User1.Text) & " Data Files"
 

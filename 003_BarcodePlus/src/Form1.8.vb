@@ -21,9 +21,10 @@ Partial Friend Class Form1
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             ' Pending edits to the current group are saved before this group's data replaces the
-            ' grid's DataSource.
-            If Check_For_Changes() = True Then
-                Save_Edits()
+            ' grid's DataSource. If they cannot be saved, the grid stays as it is.
+            If Check_For_Changes() = True AndAlso Save_Edits() = False Then
+                Me.Cursor = System.Windows.Forms.Cursors.Default
+                Exit Sub
             End If
             GroupBox4.Text = "View " & Trim(User2.Text) & " Data Files"
             btnBarcodePlus.BackColor = System.Drawing.Color.Gainsboro
@@ -47,7 +48,7 @@ Partial Friend Class Form1
                 ColumnInfo(dr("ID")) = dr("PLUS")
                 ' A blank or zero WIDTH falls back to 100 pixels. Any other value is scaled by 10,
                 ' so a WIDTH of 12 gives a 120-pixel column.
-                If dr("WIDTH").ToString.Length = 0 Or dr("WIDTH") = 0 Then
+                If dr("WIDTH").ToString.Length = 0 OrElse dr("WIDTH") = 0 Then
                     ColumnWidth(dr("ID")) = 100
                 Else
                     ColumnWidth(dr("ID")) = dr("WIDTH") * 10
@@ -139,8 +140,9 @@ Partial Friend Class Form1
         Dim TableStyle As DataGridTableStyle
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-            If Check_For_Changes() = True Then
-                Save_Edits()
+            If Check_For_Changes() = True AndAlso Save_Edits() = False Then
+                Me.Cursor = System.Windows.Forms.Cursors.Default
+                Exit Sub
             End If
             GroupBox4.Text = "View " & Trim(User3.Text) & " Data Files"
             btnBarcodePlus.BackColor = System.Drawing.Color.Gainsboro
@@ -160,7 +162,7 @@ Partial Friend Class Form1
             ColumnWidth = New String(9) {}
             For Each dr In dsGroup4Cols.SFTable
                 ColumnInfo(dr("ID")) = dr("PLUS")
-                If dr("WIDTH").ToString.Length = 0 Or dr("WIDTH") = 0 Then
+                If dr("WIDTH").ToString.Length = 0 OrElse dr("WIDTH") = 0 Then
                     ColumnWidth(dr("ID")) = 100
                 Else
                     ColumnWidth(dr("ID")) = dr("WIDTH") * 10
@@ -230,10 +232,10 @@ Partial Friend Class Form1
     ''' <summary>
     ''' Button7 writes the edits first and then re-runs the handler for the group on screen, so the
     ''' grid reloads from the saved tables. Any myGroup value other than Group1 to Group4, including
-    ''' an empty one, reloads the Barcode-QTY view.
+    ''' an empty one, reloads the Barcode-QTY view. If the save fails, the grid keeps the edits.
     ''' </summary>
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        Save_Edits()
+        If Not Save_Edits() Then Exit Sub
         Select Case myGroup
             Case "Group1"
                 btnBarcodePlus_Click(sender, e)
@@ -250,9 +252,10 @@ Partial Friend Class Form1
     ''' <summary>
     ''' All five adapters are updated in this order, and the data files are rebuilt only after every
     ''' update has succeeded. If one Update throws, the later adapters are not updated and makefiles
-    ''' is not called. The user still sees the error box.
+    ''' is not called. The user still sees the error box, and False tells the caller to keep the
+    ''' edits on screen rather than refill the tables.
     ''' </summary>
-    Private Sub Save_Edits()
+    Private Function Save_Edits() As Boolean
         Try
             BarcodeAdapter1.Update(Barcode_Dataset1)
             daGroup1.Update(dsGroup1.SFTable)
@@ -263,11 +266,13 @@ Partial Friend Class Form1
             ' saved tables.
             makefiles()
             MsgBox("Changes saved.  New datafiles have been created")
+            Return True
         Catch ex As Exception
             MsgBox("Error saving." & vbCrLf & vbCrLf & ex.ToString, MsgBoxStyle.Critical, "Barcode+")
             ReportErrors("Main", "SAVE_edits", ex.Message)
+            Return False
         End Try
-    End Sub
+    End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
@@ -477,8 +482,11 @@ Partial Friend Class Form1
             ' The whole tab is filled with the page's BackColor before the text is drawn, so the
             ' header matches its page.
             g.FillRectangle(bgBrush, e.Bounds)
+            bgBrush.Dispose()
             bgBrush = New SolidBrush(tp.ForeColor)
             g.DrawString(headerText, TabControl1.Font, bgBrush, x, sf)
+            bgBrush.Dispose()
+            sf.Dispose()
         Catch ex As Exception
             ReportErrors("Main", "", ex.Message)
         End Try

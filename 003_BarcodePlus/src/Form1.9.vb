@@ -24,7 +24,7 @@ Partial Friend Class Form1
 
     ''' <summary>
     ''' Returns the name before the last dot. For "a.b.pdb" the dots at 2 and 4 leave i2 = 5, so Mid
-    ''' takes 3 characters, giving "a.b".
+    ''' takes 3 characters, giving "a.b". A name with no dot is returned whole.
     ''' </summary>
     Private Function GetFileNameNoSuffix(ByRef FileName As String) As String
         Dim s As String
@@ -38,7 +38,7 @@ Partial Friend Class Form1
         Do While i3 > 0
             i3 = InStr(i2, FileName, ".")
             If i3 = 0 Then
-                s = Mid(FileName, 1, i2 - 2)
+                s = If(i2 = 1, FileName, Mid(FileName, 1, i2 - 2))
             Else
                 i2 = i3 + 1
             End If
@@ -258,6 +258,8 @@ Partial Friend Class Form1
             ImportData.ImportDataSet = dataImport
 
             ImportData.ShowDialog(Me)
+            ' A form shown with ShowDialog is only hidden on closing; SaveData stays readable.
+            ImportData.Dispose()
             ' The dialog keeps its options in the settings. Configure shows the same options and
             ' save_app_settings reads them back from there, so they are shown again here: Mono's
             ' bindings do not follow a setting changed elsewhere, and chkRemoveQuotes has none.
@@ -365,6 +367,15 @@ Partial Friend Class Form1
 
         Catch ex As Exception
             ReportErrors("Main", "Import_Data", ex.Message)
+            ' A failed merge or update is undone as a finished one ends: the row counter is
+            ' detached, the rows not saved are dropped and group 1's grid is bound again.
+            RemoveHandler dsGroup1.SFTable.RowChanged, AddressOf OnRowUpdated
+            RemoveHandler dsGroup2.SFTable.RowChanged, AddressOf OnRowUpdated
+            RemoveHandler dsGroup3.SFTable.RowChanged, AddressOf OnRowUpdated
+            RemoveHandler dsGroup4.SFTable.RowChanged, AddressOf OnRowUpdated
+            ProgressBar1.Value = 0
+            Load_DataSets()
+            If GroupID = 1 Then dgData.DataSource = dsGroup1
         End Try
 
     End Function
@@ -485,6 +496,7 @@ Partial Friend Class Form1
             If sArray.GetUpperBound(0) > 7 Then
                 MsgBox("Column Selection inlcudes too many columns. Limit is 8.")
                 txtImportMap.Focus()
+                e.Cancel = True
                 Exit Sub
             End If
 
@@ -501,6 +513,7 @@ Partial Friend Class Form1
                 If Not IsNumeric(sArray(i)) Then
                     MsgBox("Column Selection must be numeric, seperated by commas." & vbCrLf & "Example: 1,2,4,6 or 4,1,2,13.")
                     txtImportMap.Focus()
+                    e.Cancel = True
                     Exit Sub
                 End If
             Next

@@ -164,14 +164,14 @@ Partial Friend Class Form1
                 next    
             Else
                 ' The folder is seeded again when version.txt is absent, so version.txt marks a
-                ' completed copy. File.Copy is called without overwrite, so a file already present
-                ' in the data folder throws here.
+                ' completed copy. A file already present in the data folder, as an interrupted copy
+                ' leaves it, is kept; only the missing ones are copied.
                 If Not FileExists(MyDataFolder & "version.txt") Then
                     dim source as string = system.windows.forms.application.startuppath & "\Database\"
                     dim dirTo as DirectoryInfo = new DirectoryInfo(source)
                     dim file2 as FileSystemInfo
                     for each file2 in dirTo.GetFileSystemInfos()
-                        system.io.file.Copy(source & file2.Name, MyDataFolder & file2.Name)
+                        If Not FileExists(MyDataFolder & file2.Name) Then system.io.file.Copy(source & file2.Name, MyDataFolder & file2.Name)
                     next    
                 End If
             End If

@@ -49,8 +49,8 @@ Public Class Form2
                         DataGrid1.AllowSorting = False
                     Catch oExcept As OdbcException
                         For Each errLoop As OdbcError In oExcept.Errors
-                            MessageBox.Show(oExcept.Message)
-                            ReportErrors("ImportForm", "ODBC", oExcept.Message)
+                            MessageBox.Show(errLoop.Message)
+                            ReportErrors("ImportForm", "ODBC", errLoop.Message)
                         Next
                     End Try
 

@@ -16,7 +16,7 @@ Module Support
             FilePath = FilePath & "Error.log"
 
             Dim strAs_Written As String
-            strAs_Written = "Error Message: " & ErrorMessage & "Function: " & FunctionName & " " & "TimeStamp:" & Now.ToUniversalTime.ToString & vbCrLf
+            strAs_Written = "Error Message: " & ErrorMessage & "Module: " & ModuleName & " " & "Function: " & FunctionName & " " & "TimeStamp:" & Now.ToUniversalTime.ToString & vbCrLf
             Dim myfstream As IO.FileStream
             ' FileMode.Append creates Error.log when it is missing, but not the Barcode+ Data
             ' folder.

@@ -43,6 +43,8 @@ Public Class GroupSettingsTests
                 .WIDTH = 7
                 .REQUIRED = True
             End With
+            ' A width left blank is saved as null, and the view shows that column 100 pixels wide.
+            program.Form.dsGroup3Cols.SFTable(2).SetWIDTHNull()
             program.Answering("OK", Sub() program.Click(program.Form.SendTables))
 
             Assert.Equal("Price,7,True", program.Table("User2Cols.mdb", "PLUS, WIDTH, REQUIRED")(1))
@@ -50,6 +52,7 @@ Public Class GroupSettingsTests
             Dim column As DataGridColumnStyle = program.Form.dgData.TableStyles(0).GridColumnStyles(1)
             Assert.Equal("Price", column.HeaderText)
             Assert.Equal(70, column.Width)
+            Assert.Equal(100, program.Form.dgData.TableStyles(0).GridColumnStyles(2).Width)
         End Using
     End Sub
 

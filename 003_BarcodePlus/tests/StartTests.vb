@@ -1,9 +1,20 @@
 Public Class StartTests
 
-    <Fact>
-    Public Sub The_first_start_seeds_the_data_folder_and_opens_the_window()
+    ''' <summary>
+    ''' A data folder without version.txt, as a copy broken off leaves it, is seeded again: the
+    ''' files it lacks are copied.
+    ''' </summary>
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub The_first_start_seeds_the_data_folder_and_opens_the_window(ByVal interrupted As Boolean)
         Dim home As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         Dim bin As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim data As String = IO.Path.Combine(home, ".config", "Raltetec Software", "Barcode+")
+        If interrupted Then
+            IO.Directory.CreateDirectory(data)
+            IO.File.Copy(IO.Path.Combine(bin, "Database", "TitleInfo.mdb"), IO.Path.Combine(data, "TitleInfo.mdb"))
+        End If
         Dim start As New ProcessStartInfo("mono", """" & IO.Path.Combine(bin, "BarcodePlus.exe") & """") With {.UseShellExecute = False}
         start.EnvironmentVariables("HOME") = home
         start.EnvironmentVariables.Remove("XDG_CONFIG_HOME")
@@ -18,7 +29,6 @@ Public Class StartTests
             Threading.Thread.Sleep(1000)
             process.Kill()
         End Using
-        Dim data As String = IO.Path.Combine(home, ".config", "Raltetec Software", "Barcode+")
         For Each file As String In IO.Directory.GetFiles(IO.Path.Combine(bin, "Database"))
             Assert.True(IO.File.Exists(IO.Path.Combine(data, IO.Path.GetFileName(file))), file)
         Next

@@ -40,9 +40,9 @@ Public Class SyncTests
 
     ''' <summary>
     ''' Puts the scanner's five tables, less the one named missing, in folder: A1 2, B2 5 and B2 1
-    ''' scanned; P1, P2, U1, U2 and U3 in the groups.
+    ''' scanned; P1, P2 (with the second field given), U1, U2 and U3 in the groups.
     ''' </summary>
-    Private Shared Sub Scanner(ByVal program As Program, ByVal folder As String, Optional ByVal missing As String = "")
+    Private Shared Sub Scanner(ByVal program As Program, ByVal folder As String, Optional ByVal missing As String = "", Optional ByVal p2 As String = "new")
         IO.Directory.CreateDirectory(folder)
         For Each table As String In {"Barcode", "Barcode+", "User1", "User2", "User3"}
             If table = missing Then Continue For
@@ -50,7 +50,7 @@ Public Class SyncTests
             IO.File.Copy(IO.Path.Combine(program.DataFolder, table & ".mdb"), mdb)
             Select Case table
                 Case "Barcode" : Rows(mdb, Barcode, {"A1", "2"}, {"B2", "5"}, {"B2", "1"})
-                Case "Barcode+" : Rows(mdb, Plus, {"P1", "new"}, {"P2", "new"})
+                Case "Barcode+" : Rows(mdb, Plus, {"P1", "new"}, {"P2", p2})
                 Case Else : Rows(mdb, Plus, {"U" & table.Last(), "new"})
             End Select
             Assert.Equal(0, program.Form.SFConvertPDB("-PCtoPDB", mdb, False))
@@ -283,6 +283,25 @@ Public Class SyncTests
                         program.Form.chkOverwrite.Checked = True
 
                         Assert.Contains(message, Synchronize(program))
+
+                        Assert.Equal({"A1", "C3"}, Barcodes(program))
+                    End Sub)
+    End Sub
+
+    ''' <summary>A scanned value too long for the desktop stops the merge before it saves: the desktop keeps its rows.</summary>
+    <Theory>
+    <InlineData("Overwrite")>
+    <InlineData("Update")>
+    <InlineData("Append")>
+    Public Sub A_value_too_long_for_the_desktop_stops_the_merge(ByVal choice As String)
+        WithScanner(Sub(program, device)
+                        Scanner(program, Tables(device, False), p2:=New String("x"c, 51))
+                        Desktop(program)
+                        program.Form.chkOverwrite.Checked = choice = "Overwrite"
+                        program.Form.chkUpdate.Checked = choice = "Update"
+                        program.Form.chkAppend.Checked = choice = "Append"
+
+                        Synchronize(program)
 
                         Assert.Equal({"A1", "C3"}, Barcodes(program))
                     End Sub)

@@ -48,6 +48,26 @@ Public Class ViewTests
     End Sub
 
     <Fact>
+    Public Sub Edits_that_fail_to_save_stay_in_the_grid()
+        Using program As New Program
+            Exporting(program, False, False, False)
+            program.Click(program.Form.btnUser1)
+            Dim row As DataRow = program.Form.dsGroup2.SFTable.NewRow()
+            row("PLUS1") = "A1"
+            program.Form.dsGroup2.SFTable.Rows.Add(row)
+            Dim database As String = IO.Path.Combine(program.DataFolder, "Desktop_User1.mdb")
+            IO.File.Move(database, database & ".away")
+
+            Assert.Contains("Error saving.", program.Answering("OK", Sub() program.Click(program.Form.Button7)).Single())
+            Assert.True(program.Form.dsGroup2.HasChanges())
+
+            IO.File.Move(database & ".away", database)
+            program.Answering("OK", Sub() program.Click(program.Form.Button7))
+            Assert.Equal({"A1"}, program.Table("Desktop_User1.mdb", "PLUS1"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub The_exports_follow_the_file_types_and_the_header_option()
         Using program As New Program
             Dim folder As String = Exporting(program, True, False, False)
