@@ -368,14 +368,15 @@ Partial Friend Class Form1
         Catch ex As Exception
             ReportErrors("Main", "Import_Data", ex.Message)
             ' A failed merge or update is undone as a finished one ends: the row counter is
-            ' detached, the rows not saved are dropped and group 1's grid is bound again.
+            ' detached, the rows not saved are dropped, and the view that group 1 unbound is
+            ' shown again.
             RemoveHandler dsGroup1.SFTable.RowChanged, AddressOf OnRowUpdated
             RemoveHandler dsGroup2.SFTable.RowChanged, AddressOf OnRowUpdated
             RemoveHandler dsGroup3.SFTable.RowChanged, AddressOf OnRowUpdated
             RemoveHandler dsGroup4.SFTable.RowChanged, AddressOf OnRowUpdated
             ProgressBar1.Value = 0
             Load_DataSets()
-            If GroupID = 1 Then dgData.DataSource = dsGroup1
+            If GroupID = 1 Then TabControl1_SelectedIndexChanged(Me, EventArgs.Empty)
         End Try
 
     End Function
