@@ -449,7 +449,7 @@ MyError:
 
         Catch ex As Exception
             ReportErrors("Main", "Update_Desktop_Data", ex.Message)
-            ' The rows queued in memory and not saved are dropped again.
+            ' Rows queued in memory and not saved are dropped, so no later save writes them.
             Load_DataSets()
         End Try
     End Sub
@@ -479,7 +479,7 @@ MyError:
 
         Catch ex As Exception
             ReportErrors("Main", "Apppend_Device_Data", ex.Message)
-            ' The rows appended in memory and not saved are dropped again.
+            ' Rows appended in memory and not saved are dropped, so no later save writes them.
             Load_DataSets()
         End Try
     End Sub

@@ -271,7 +271,7 @@ Partial Friend Class Form1
 
         Catch genEx As Exception
             Call ReportErrors("Main", "Overwrite_Desktop_Data", genEx.Message)
-            ' The rows appended in memory and not saved are dropped again.
+            ' Rows appended in memory and not saved are dropped, so no later save writes them.
             Load_DataSets()
         End Try
 
