@@ -1,7 +1,7 @@
 ' Stand-in for the Satellite Forms control (ProgID SFrmAX.SFrmAXCtrl.70) with HotSync and the
 ' Palm. The Palm is the folder named by the environment variable SCANNER_PALM_DIR: no such
 ' variable or folder means no Palm in its cradle. CreateObject finds SatFormsControl by its ProgId,
-' so AxSFrmAX70 (001_AxSFrmAXLib70) hosts it unchanged. A table on the Palm is a table file of
+' so AxSFrmAX70 (AxSFrmAXLib70) hosts it unchanged. A table on the Palm is a table file of
 ' PalmTable.vb named as SFConvertPDB.exe names it (EMGM90300_BARCODE.PDB for Barcode.mdb).
 Imports System.IO
 Imports System.Runtime.InteropServices

@@ -1,5 +1,5 @@
 /*
- * Stand-in for CeRemote.dll, the link to a Windows Mobile scanner (Module4's SF_PPC* calls).
+ * Stand-in for CeRemote.dll, the link to a Windows Mobile scanner (the SF_PPC* calls of NativeMethods).
  *
  * The device is the folder named by the environment variable SCANNER_WINCE_DIR: a device path
  * such as "\Program Files\Barcode+\EMGM90300_BARCODE.PDB" is that folder plus the path, each
@@ -7,7 +7,7 @@
  * no device is connected. Desktop paths may be written with backslashes; they become '/'.
  * Mono reaches these functions through the <dllmap> of CeRemote.dll in App.config.
  *
- * Return values, as Module4's callers test them:
+ * Return values, as the callers of the SF_PPC* calls test them:
  *   RemoteInit, RemoteDeInit, CeDirectoryExists, CeMakeDirectory: BOOL, nonzero (1) for success.
  *   SendFile, GetFile: short, 0 for success; 1 no device, 2 source missing, 3 destination
  *   cannot be written.

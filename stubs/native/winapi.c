@@ -1,5 +1,5 @@
 /*
- * Stand-in for the few user32, gdi32 and kernel32 calls of Form1 and Module4 (SetMenuInfo,
+ * Stand-in for the few user32, gdi32 and kernel32 calls of Form1 and NativeMethods (SetMenuInfo,
  * DrawMenuBar, CreateSolidBrush, DeleteObject, Sleep), reached under Mono through the <dllmap>
  * entries of App.config. Mono draws its own menus, so they cannot be coloured here: SetMenuInfo
  * applies nothing and says so. A brush is a small block that holds its colour until DeleteObject.

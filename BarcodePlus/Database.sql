@@ -1,5 +1,5 @@
 -- Recreates the SQLite files that stand in for the shipped Access databases (src/Database):
---   cd 003_BarcodePlus/src/Database && rm -f *.mdb && sqlite3 < ../../Database.sql && echo 3.0 > version.txt
+--   cd BarcodePlus/src/Database && rm -f *.mdb && sqlite3 < ../../Database.sql && echo 3.0 > version.txt
 -- Each holds one table SFTable typed as the typed DataSets expect (Mono.Data.Sqlite maps
 -- BOOLEAN to Boolean and INTEGER to Int64). Text compares without case, as in Jet.
 ATTACH 'TitleInfo.mdb' AS t;

@@ -4,7 +4,7 @@ Imports System.Runtime.InteropServices
 ''' Entry points exported by CeRemote.dll for working with a connected mobile device, plus the
 ''' kernel32 sleep call.
 ''' </summary>
-Friend Module Module4
+Friend Module NativeMethods
 
 #Region "GAPIdll"
     ''' <summary>
