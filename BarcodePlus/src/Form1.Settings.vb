@@ -404,7 +404,7 @@ Partial Friend Class Form1
             Dim col(9) As String
             ' Widths are kept as strings and converted back to integers when assigned to Width,
             ' which relies on Option Strict Off.
-            Dim width(9) As String
+            Dim ColumnWidth(9) As String
 
             For Each r As DataRow In dsGroup1Cols.SFTable
 
@@ -417,9 +417,9 @@ Partial Friend Class Form1
                 ' ToString is empty, and OrElse stops there, so the numeric compare never sees a
                 ' null. Any other WIDTH is stored in tens of pixels: WIDTH 12 becomes 120.
                 If (r.Item("WIDTH").ToString.Length = 0 OrElse r.Item("WIDTH") = 0) Then
-                    width(CInt(r.Item("ID"))) = 100
+                    ColumnWidth(CInt(r.Item("ID"))) = 100
                 Else
-                    width(CInt(r.Item("ID"))) = r.Item("WIDTH") * 10
+                    ColumnWidth(CInt(r.Item("ID"))) = r.Item("WIDTH") * 10
                 End If
 
             Next
@@ -431,14 +431,14 @@ Partial Friend Class Form1
             gridcolumn1.MappingName = "PLUS1"
             gridcolumn1.HeaderText = col(1)
             gridcolumn1.NullText = ""
-            gridcolumn1.Width = width(1)
+            gridcolumn1.Width = ColumnWidth(1)
 
             ts.GridColumnStyles.Add(gridcolumn1)
 
             gridcolumn2 = New DataGridTextBoxColumn
             gridcolumn2.MappingName = "PLUS2"
             gridcolumn2.HeaderText = col(2)
-            gridcolumn2.Width = width(2)
+            gridcolumn2.Width = ColumnWidth(2)
             gridcolumn2.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn2)
@@ -446,7 +446,7 @@ Partial Friend Class Form1
             gridcolumn3 = New DataGridTextBoxColumn
             gridcolumn3.MappingName = "PLUS3"
             gridcolumn3.HeaderText = col(3)
-            gridcolumn3.Width = width(3)
+            gridcolumn3.Width = ColumnWidth(3)
             gridcolumn3.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn3)
@@ -454,7 +454,7 @@ Partial Friend Class Form1
             gridcolumn4 = New DataGridTextBoxColumn
             gridcolumn4.MappingName = "PLUS4"
             gridcolumn4.HeaderText = col(4)
-            gridcolumn4.Width = width(4)
+            gridcolumn4.Width = ColumnWidth(4)
             gridcolumn4.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn4)
@@ -462,7 +462,7 @@ Partial Friend Class Form1
             gridcolumn5 = New DataGridTextBoxColumn
             gridcolumn5.MappingName = "PLUS5"
             gridcolumn5.HeaderText = col(5)
-            gridcolumn5.Width = width(5)
+            gridcolumn5.Width = ColumnWidth(5)
             gridcolumn5.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn5)
@@ -470,7 +470,7 @@ Partial Friend Class Form1
             gridcolumn6 = New DataGridTextBoxColumn
             gridcolumn6.MappingName = "PLUS6"
             gridcolumn6.HeaderText = col(6)
-            gridcolumn6.Width = width(6)
+            gridcolumn6.Width = ColumnWidth(6)
             gridcolumn6.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn6)
@@ -478,7 +478,7 @@ Partial Friend Class Form1
             gridcolumn7 = New DataGridTextBoxColumn
             gridcolumn7.MappingName = "PLUS7"
             gridcolumn7.HeaderText = col(7)
-            gridcolumn7.Width = width(7)
+            gridcolumn7.Width = ColumnWidth(7)
             gridcolumn7.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn7)
@@ -486,7 +486,7 @@ Partial Friend Class Form1
             gridcolumn8 = New DataGridTextBoxColumn
             gridcolumn8.MappingName = "PLUS8"
             gridcolumn8.HeaderText = col(8)
-            gridcolumn8.Width = width(8)
+            gridcolumn8.Width = ColumnWidth(8)
             gridcolumn8.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn8)
@@ -550,7 +550,7 @@ Partial Friend Class Form1
             myGroup = "Group2"
 
             Dim col(9) As String
-            Dim width(9) As String
+            Dim ColumnWidth(9) As String
 
             For Each r As DataRow In dsGroup2Cols.SFTable
 
@@ -561,9 +561,9 @@ Partial Friend Class Form1
                 ' An empty or null WIDTH, or a WIDTH of 0, gives the default 100 pixels. Any other
                 ' WIDTH is stored in tens of pixels: WIDTH 12 becomes 120.
                 If (r.Item("WIDTH").ToString.Length = 0 OrElse r.Item("WIDTH") = 0) Then
-                    width(CInt(r.Item("ID"))) = 100
+                    ColumnWidth(CInt(r.Item("ID"))) = 100
                 Else
-                    width(CInt(r.Item("ID"))) = r.Item("WIDTH") * 10
+                    ColumnWidth(CInt(r.Item("ID"))) = r.Item("WIDTH") * 10
                 End If
 
             Next
@@ -574,7 +574,7 @@ Partial Friend Class Form1
             gridcolumn1 = New DataGridTextBoxColumn
             gridcolumn1.MappingName = "PLUS1"
             gridcolumn1.HeaderText = col(1)
-            gridcolumn1.Width = width(1)
+            gridcolumn1.Width = ColumnWidth(1)
             gridcolumn1.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn1)
@@ -582,7 +582,7 @@ Partial Friend Class Form1
             gridcolumn2 = New DataGridTextBoxColumn
             gridcolumn2.MappingName = "PLUS2"
             gridcolumn2.HeaderText = col(2)
-            gridcolumn2.Width = width(2)
+            gridcolumn2.Width = ColumnWidth(2)
             gridcolumn2.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn2)
@@ -590,7 +590,7 @@ Partial Friend Class Form1
             gridcolumn3 = New DataGridTextBoxColumn
             gridcolumn3.MappingName = "PLUS3"
             gridcolumn3.HeaderText = col(3)
-            gridcolumn3.Width = width(3)
+            gridcolumn3.Width = ColumnWidth(3)
             gridcolumn3.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn3)
@@ -598,7 +598,7 @@ Partial Friend Class Form1
             gridcolumn4 = New DataGridTextBoxColumn
             gridcolumn4.MappingName = "PLUS4"
             gridcolumn4.HeaderText = col(4)
-            gridcolumn4.Width = width(4)
+            gridcolumn4.Width = ColumnWidth(4)
             gridcolumn4.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn4)
@@ -606,7 +606,7 @@ Partial Friend Class Form1
             gridcolumn5 = New DataGridTextBoxColumn
             gridcolumn5.MappingName = "PLUS5"
             gridcolumn5.HeaderText = col(5)
-            gridcolumn5.Width = width(5)
+            gridcolumn5.Width = ColumnWidth(5)
             gridcolumn5.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn5)
@@ -614,7 +614,7 @@ Partial Friend Class Form1
             gridcolumn6 = New DataGridTextBoxColumn
             gridcolumn6.MappingName = "PLUS6"
             gridcolumn6.HeaderText = col(6)
-            gridcolumn6.Width = width(6)
+            gridcolumn6.Width = ColumnWidth(6)
             gridcolumn6.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn6)
@@ -622,7 +622,7 @@ Partial Friend Class Form1
             gridcolumn7 = New DataGridTextBoxColumn
             gridcolumn7.MappingName = "PLUS7"
             gridcolumn7.HeaderText = col(7)
-            gridcolumn7.Width = width(7)
+            gridcolumn7.Width = ColumnWidth(7)
             gridcolumn7.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn7)
@@ -630,7 +630,7 @@ Partial Friend Class Form1
             gridcolumn8 = New DataGridTextBoxColumn
             gridcolumn8.MappingName = "PLUS8"
             gridcolumn8.HeaderText = col(8)
-            gridcolumn8.Width = width(8)
+            gridcolumn8.Width = ColumnWidth(8)
             gridcolumn8.NullText = ""
 
             ts.GridColumnStyles.Add(gridcolumn8)

@@ -6,14 +6,14 @@ Partial Friend Class Form1
 
     Private Sub btnUser2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUser2.Click
 
-        Dim Barcode_column As DataGridTextBoxColumn
-        Dim Description_column As DataGridTextBoxColumn
-        Dim Description2_column As DataGridTextBoxColumn
-        Dim Price_column As DataGridTextBoxColumn
-        Dim Price2_column As DataGridTextBoxColumn
-        Dim Plu_column As DataGridTextBoxColumn
-        Dim Enddate_column As DataGridTextBoxColumn
-        Dim Quantity_column As DataGridTextBoxColumn
+        Dim gridcolumn1 As DataGridTextBoxColumn
+        Dim gridcolumn2 As DataGridTextBoxColumn
+        Dim gridcolumn8 As DataGridTextBoxColumn
+        Dim gridcolumn4 As DataGridTextBoxColumn
+        Dim gridcolumn5 As DataGridTextBoxColumn
+        Dim gridcolumn3 As DataGridTextBoxColumn
+        Dim gridcolumn6 As DataGridTextBoxColumn
+        Dim gridcolumn7 As DataGridTextBoxColumn
         Dim ColumnInfo() As String
         Dim ColumnWidth() As String
         Dim dr As DataRow
@@ -22,7 +22,7 @@ Partial Friend Class Form1
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             ' Pending edits to the current group are saved before this group's data replaces the
             ' grid's DataSource. If they cannot be saved, the grid stays as it is.
-            If Check_For_Changes() = True AndAlso Save_Edits() = False Then
+            If Check_For_Changes() AndAlso Not Save_Edits() Then
                 Me.Cursor = System.Windows.Forms.Cursors.Default
                 Exit Sub
             End If
@@ -57,56 +57,55 @@ Partial Friend Class Form1
             TableStyle = New DataGridTableStyle
             ' The style only applies if this name matches the TableName of the bound DataTable.
             TableStyle.MappingName = "SFTable"
-            Barcode_column = New DataGridTextBoxColumn
-            Barcode_column.MappingName = "PLUS1"
-            Barcode_column.HeaderText = ColumnInfo(1)
-            Barcode_column.Width = ColumnWidth(1)
-            Barcode_column.NullText = ""
-            ' Columns show in the order they are added, PLUS1 through PLUS8, whatever the variable
-            ' names suggest.
-            TableStyle.GridColumnStyles.Add(Barcode_column)
-            Description_column = New DataGridTextBoxColumn
-            Description_column.MappingName = "PLUS2"
-            Description_column.HeaderText = ColumnInfo(2)
-            Description_column.Width = ColumnWidth(2)
-            Description_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Description_column)
-            Plu_column = New DataGridTextBoxColumn
-            Plu_column.MappingName = "PLUS3"
-            Plu_column.HeaderText = ColumnInfo(3)
-            Plu_column.Width = ColumnWidth(3)
-            Plu_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Plu_column)
-            Price_column = New DataGridTextBoxColumn
-            Price_column.MappingName = "PLUS4"
-            Price_column.HeaderText = ColumnInfo(4)
-            Price_column.Width = ColumnWidth(4)
-            Price_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Price_column)
-            Price2_column = New DataGridTextBoxColumn
-            Price2_column.MappingName = "PLUS5"
-            Price2_column.HeaderText = ColumnInfo(5)
-            Price2_column.Width = ColumnWidth(5)
-            Price2_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Price2_column)
-            Enddate_column = New DataGridTextBoxColumn
-            Enddate_column.MappingName = "PLUS6"
-            Enddate_column.HeaderText = ColumnInfo(6)
-            Enddate_column.Width = ColumnWidth(6)
-            Enddate_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Enddate_column)
-            Quantity_column = New DataGridTextBoxColumn
-            Quantity_column.MappingName = "PLUS7"
-            Quantity_column.HeaderText = ColumnInfo(7)
-            Quantity_column.Width = ColumnWidth(7)
-            Quantity_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Quantity_column)
-            Description2_column = New DataGridTextBoxColumn
-            Description2_column.MappingName = "PLUS8"
-            Description2_column.HeaderText = ColumnInfo(8)
-            Description2_column.Width = ColumnWidth(8)
-            Description2_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Description2_column)
+            gridcolumn1 = New DataGridTextBoxColumn
+            gridcolumn1.MappingName = "PLUS1"
+            gridcolumn1.HeaderText = ColumnInfo(1)
+            gridcolumn1.Width = ColumnWidth(1)
+            gridcolumn1.NullText = ""
+            ' Columns show in the order they are added, PLUS1 through PLUS8.
+            TableStyle.GridColumnStyles.Add(gridcolumn1)
+            gridcolumn2 = New DataGridTextBoxColumn
+            gridcolumn2.MappingName = "PLUS2"
+            gridcolumn2.HeaderText = ColumnInfo(2)
+            gridcolumn2.Width = ColumnWidth(2)
+            gridcolumn2.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn2)
+            gridcolumn3 = New DataGridTextBoxColumn
+            gridcolumn3.MappingName = "PLUS3"
+            gridcolumn3.HeaderText = ColumnInfo(3)
+            gridcolumn3.Width = ColumnWidth(3)
+            gridcolumn3.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn3)
+            gridcolumn4 = New DataGridTextBoxColumn
+            gridcolumn4.MappingName = "PLUS4"
+            gridcolumn4.HeaderText = ColumnInfo(4)
+            gridcolumn4.Width = ColumnWidth(4)
+            gridcolumn4.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn4)
+            gridcolumn5 = New DataGridTextBoxColumn
+            gridcolumn5.MappingName = "PLUS5"
+            gridcolumn5.HeaderText = ColumnInfo(5)
+            gridcolumn5.Width = ColumnWidth(5)
+            gridcolumn5.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn5)
+            gridcolumn6 = New DataGridTextBoxColumn
+            gridcolumn6.MappingName = "PLUS6"
+            gridcolumn6.HeaderText = ColumnInfo(6)
+            gridcolumn6.Width = ColumnWidth(6)
+            gridcolumn6.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn6)
+            gridcolumn7 = New DataGridTextBoxColumn
+            gridcolumn7.MappingName = "PLUS7"
+            gridcolumn7.HeaderText = ColumnInfo(7)
+            gridcolumn7.Width = ColumnWidth(7)
+            gridcolumn7.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn7)
+            gridcolumn8 = New DataGridTextBoxColumn
+            gridcolumn8.MappingName = "PLUS8"
+            gridcolumn8.HeaderText = ColumnInfo(8)
+            gridcolumn8.Width = ColumnWidth(8)
+            gridcolumn8.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn8)
             TableStyle.AlternatingBackColor = Color.WhiteSmoke
             ' The grid rejects a second table style with the same MappingName, so the old style
             ' has to be removed before the new one is added.
@@ -126,21 +125,21 @@ Partial Friend Class Form1
     ''' </summary>
     Private Sub btnUser3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUser3.Click
 
-        Dim Barcode_column As DataGridTextBoxColumn
-        Dim Description_column As DataGridTextBoxColumn
-        Dim Description2_column As DataGridTextBoxColumn
-        Dim Price_column As DataGridTextBoxColumn
-        Dim Price2_column As DataGridTextBoxColumn
-        Dim Plu_column As DataGridTextBoxColumn
-        Dim Enddate_column As DataGridTextBoxColumn
-        Dim Quantity_column As DataGridTextBoxColumn
+        Dim gridcolumn1 As DataGridTextBoxColumn
+        Dim gridcolumn2 As DataGridTextBoxColumn
+        Dim gridcolumn8 As DataGridTextBoxColumn
+        Dim gridcolumn4 As DataGridTextBoxColumn
+        Dim gridcolumn5 As DataGridTextBoxColumn
+        Dim gridcolumn3 As DataGridTextBoxColumn
+        Dim gridcolumn6 As DataGridTextBoxColumn
+        Dim gridcolumn7 As DataGridTextBoxColumn
         Dim ColumnInfo() As String
         Dim ColumnWidth() As String
         Dim dr As DataRow
         Dim TableStyle As DataGridTableStyle
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-            If Check_For_Changes() = True AndAlso Save_Edits() = False Then
+            If Check_For_Changes() AndAlso Not Save_Edits() Then
                 Me.Cursor = System.Windows.Forms.Cursors.Default
                 Exit Sub
             End If
@@ -170,54 +169,54 @@ Partial Friend Class Form1
             Next
             TableStyle = New DataGridTableStyle
             TableStyle.MappingName = "SFTable"
-            Barcode_column = New DataGridTextBoxColumn
-            Barcode_column.MappingName = "PLUS1"
-            Barcode_column.HeaderText = ColumnInfo(1)
-            Barcode_column.Width = ColumnWidth(1)
-            Barcode_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Barcode_column)
-            Description_column = New DataGridTextBoxColumn
-            Description_column.MappingName = "PLUS2"
-            Description_column.HeaderText = ColumnInfo(2)
-            Description_column.Width = ColumnWidth(2)
-            Description_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Description_column)
-            Plu_column = New DataGridTextBoxColumn
-            Plu_column.MappingName = "PLUS3"
-            Plu_column.HeaderText = ColumnInfo(3)
-            Plu_column.Width = ColumnWidth(3)
-            Plu_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Plu_column)
-            Price_column = New DataGridTextBoxColumn
-            Price_column.MappingName = "PLUS4"
-            Price_column.HeaderText = ColumnInfo(4)
-            Price_column.Width = ColumnWidth(4)
-            Price_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Price_column)
-            Price2_column = New DataGridTextBoxColumn
-            Price2_column.MappingName = "PLUS5"
-            Price2_column.HeaderText = ColumnInfo(5)
-            Price2_column.Width = ColumnWidth(5)
-            Price2_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Price2_column)
-            Enddate_column = New DataGridTextBoxColumn
-            Enddate_column.MappingName = "PLUS6"
-            Enddate_column.HeaderText = ColumnInfo(6)
-            Enddate_column.Width = ColumnWidth(6)
-            Enddate_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Enddate_column)
-            Quantity_column = New DataGridTextBoxColumn
-            Quantity_column.MappingName = "PLUS7"
-            Quantity_column.HeaderText = ColumnInfo(7)
-            Quantity_column.Width = ColumnWidth(7)
-            Quantity_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Quantity_column)
-            Description2_column = New DataGridTextBoxColumn
-            Description2_column.MappingName = "PLUS8"
-            Description2_column.HeaderText = ColumnInfo(8)
-            Description2_column.Width = ColumnWidth(8)
-            Description2_column.NullText = ""
-            TableStyle.GridColumnStyles.Add(Description2_column)
+            gridcolumn1 = New DataGridTextBoxColumn
+            gridcolumn1.MappingName = "PLUS1"
+            gridcolumn1.HeaderText = ColumnInfo(1)
+            gridcolumn1.Width = ColumnWidth(1)
+            gridcolumn1.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn1)
+            gridcolumn2 = New DataGridTextBoxColumn
+            gridcolumn2.MappingName = "PLUS2"
+            gridcolumn2.HeaderText = ColumnInfo(2)
+            gridcolumn2.Width = ColumnWidth(2)
+            gridcolumn2.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn2)
+            gridcolumn3 = New DataGridTextBoxColumn
+            gridcolumn3.MappingName = "PLUS3"
+            gridcolumn3.HeaderText = ColumnInfo(3)
+            gridcolumn3.Width = ColumnWidth(3)
+            gridcolumn3.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn3)
+            gridcolumn4 = New DataGridTextBoxColumn
+            gridcolumn4.MappingName = "PLUS4"
+            gridcolumn4.HeaderText = ColumnInfo(4)
+            gridcolumn4.Width = ColumnWidth(4)
+            gridcolumn4.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn4)
+            gridcolumn5 = New DataGridTextBoxColumn
+            gridcolumn5.MappingName = "PLUS5"
+            gridcolumn5.HeaderText = ColumnInfo(5)
+            gridcolumn5.Width = ColumnWidth(5)
+            gridcolumn5.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn5)
+            gridcolumn6 = New DataGridTextBoxColumn
+            gridcolumn6.MappingName = "PLUS6"
+            gridcolumn6.HeaderText = ColumnInfo(6)
+            gridcolumn6.Width = ColumnWidth(6)
+            gridcolumn6.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn6)
+            gridcolumn7 = New DataGridTextBoxColumn
+            gridcolumn7.MappingName = "PLUS7"
+            gridcolumn7.HeaderText = ColumnInfo(7)
+            gridcolumn7.Width = ColumnWidth(7)
+            gridcolumn7.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn7)
+            gridcolumn8 = New DataGridTextBoxColumn
+            gridcolumn8.MappingName = "PLUS8"
+            gridcolumn8.HeaderText = ColumnInfo(8)
+            gridcolumn8.Width = ColumnWidth(8)
+            gridcolumn8.NullText = ""
+            TableStyle.GridColumnStyles.Add(gridcolumn8)
             TableStyle.AlternatingBackColor = Color.WhiteSmoke
             ' Clearing first avoids the duplicate MappingName error when this view is opened
             ' again.
@@ -296,9 +295,9 @@ Partial Friend Class Form1
     ''' including an empty one, opens Barcode-QTY.txt from the data folder.
     ''' </summary>
     Private Sub btnTab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTab.Click
-        ' fk starts empty, so the message still builds if the failure happens before the path is
+        ' filePath starts empty, so the message still builds if the failure happens before the path is
         ' set.
-        Dim fk As String = ""
+        Dim filePath As String = ""
         Dim FileName As String
         If myGroup = "Group1" Then FileName = Trim(Plus.Text)
         If myGroup = "Group2" Then FileName = Trim(User1.Text)
@@ -306,13 +305,13 @@ Partial Friend Class Form1
         If myGroup = "Group4" Then FileName = Trim(User3.Text)
         If myGroup <> "Group1" And myGroup <> "Group2" And myGroup <> "Group3" And myGroup <> "Group4" Then FileName = "Barcode-QTY"
         Try
-            fk = My.Settings.MyPath & "\" & FileName & ".txt"
+            filePath = My.Settings.MyPath & "\" & FileName & ".txt"
             ' Any failure to open the file, not only a missing file, ends in the "not present"
             ' message.
-            Process.Start(fk)
+            Process.Start(filePath)
         Catch
             MsgBox("No data to view." & vbNewLine & vbNewLine & "[" _
-            & fk & "]" & " is not present." & vbNewLine & vbNewLine & "Have you downloaded the scanner data? Is Create Tab File checked?", MsgBoxStyle.Information, "Barcode+")
+            & filePath & "]" & " is not present." & vbNewLine & vbNewLine & "Have you downloaded the scanner data? Is Create Tab File checked?", MsgBoxStyle.Information, "Barcode+")
 
         End Try
     End Sub
@@ -322,7 +321,7 @@ Partial Friend Class Form1
     ''' </summary>
     Private Sub btnCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCSV.Click
 
-        Dim fk As String = ""
+        Dim filePath As String = ""
         Dim FileName As String
         If myGroup = "Group1" Then FileName = Trim(Plus.Text)
         If myGroup = "Group2" Then FileName = Trim(User1.Text)
@@ -330,11 +329,11 @@ Partial Friend Class Form1
         If myGroup = "Group4" Then FileName = Trim(User3.Text)
         If myGroup <> "Group1" And myGroup <> "Group2" And myGroup <> "Group3" And myGroup <> "Group4" Then FileName = "Barcode-QTY"
         Try
-            fk = My.Settings.MyPath & "\" & FileName & ".csv"
-            Process.Start(fk)
+            filePath = My.Settings.MyPath & "\" & FileName & ".csv"
+            Process.Start(filePath)
         Catch
             MsgBox("No data to view." & vbNewLine & vbNewLine & "[" _
-            & fk & "]" & " is not present." & vbNewLine & vbNewLine & "Have you downloaded the scanner data? Is Create CSV file checked?", MsgBoxStyle.Information, "Barcode+")
+            & filePath & "]" & " is not present." & vbNewLine & vbNewLine & "Have you downloaded the scanner data? Is Create CSV file checked?", MsgBoxStyle.Information, "Barcode+")
         End Try
 
     End Sub
@@ -474,7 +473,7 @@ Partial Friend Class Form1
         Dim headerText As String
         ' The text rectangle sits 2 pixels below the tab bounds and is 2 pixels shorter. Bounds at
         ' Y=0 with height 20 give text at Y=2 with height 18.
-        Dim x As New RectangleF(e.Bounds.X, e.Bounds.Y + 2, e.Bounds.Width, e.Bounds.Height - 2)
+        Dim textBounds As New RectangleF(e.Bounds.X, e.Bounds.Y + 2, e.Bounds.Width, e.Bounds.Height - 2)
         Try
             sf.Alignment = StringAlignment.Center
             headerText = tp.Text
@@ -484,7 +483,7 @@ Partial Friend Class Form1
             g.FillRectangle(bgBrush, e.Bounds)
             bgBrush.Dispose()
             bgBrush = New SolidBrush(tp.ForeColor)
-            g.DrawString(headerText, TabControl1.Font, bgBrush, x, sf)
+            g.DrawString(headerText, TabControl1.Font, bgBrush, textBounds, sf)
             bgBrush.Dispose()
             sf.Dispose()
         Catch ex As Exception
