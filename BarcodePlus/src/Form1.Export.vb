@@ -18,21 +18,21 @@ Partial Friend Class Form1
         Try
             ' ########################################################################
             ' ########### Create the system barcode files
-            Dim zBarcodeQty As String = "BarcodeQty"
+            Dim copyName As String = "BarcodeQty"
             ' The copy overwrites an existing file. MyFileFolder is joined without a separator, so
             ' it must already end with one. If two names clean up to the same text, the later copy
             ' replaces the earlier one.
-            File.Copy(strBarcode, MyFileFolder & RemoveFunkyChars(zBarcodeQty) & ".MDB", True)
+            File.Copy(strBarcode, MyFileFolder & RemoveFunkyChars(copyName) & ".MDB", True)
             ' The same variable is reused for each copy's target name. From here on the name comes
             ' from the button caption rather than a fixed word.
-            zBarcodeQty = Trim(btnBarcodePlus.Text)
-            File.Copy(strBarcodePlus, MyFileFolder & RemoveFunkyChars(zBarcodeQty) & ".MDB", True)
-            zBarcodeQty = Trim(btnUser1.Text)
-            File.Copy(strUser1, MyFileFolder & RemoveFunkyChars(zBarcodeQty) & ".MDB", True)
-            zBarcodeQty = Trim(btnUser2.Text)
-            File.Copy(strUser2, MyFileFolder & RemoveFunkyChars(zBarcodeQty) & ".MDB", True)
-            zBarcodeQty = Trim(btnUser3.Text)
-            File.Copy(strUser3, MyFileFolder & RemoveFunkyChars(zBarcodeQty) & ".MDB", True)
+            copyName = Trim(btnBarcodePlus.Text)
+            File.Copy(strBarcodePlus, MyFileFolder & RemoveFunkyChars(copyName) & ".MDB", True)
+            copyName = Trim(btnUser1.Text)
+            File.Copy(strUser1, MyFileFolder & RemoveFunkyChars(copyName) & ".MDB", True)
+            copyName = Trim(btnUser2.Text)
+            File.Copy(strUser2, MyFileFolder & RemoveFunkyChars(copyName) & ".MDB", True)
+            copyName = Trim(btnUser3.Text)
+            File.Copy(strUser3, MyFileFolder & RemoveFunkyChars(copyName) & ".MDB", True)
 
             ' ##############################################################
             ' ################ EXPORT BARCODE                   ############
@@ -320,59 +320,59 @@ Skip4:
 
             ' This point is reached only when chkTAB is checked. The tab set does not depend on
             ' the CSV set and rereads every table itself.
-            Dim iCount_1 As Integer
-            Dim StrExport_1 As String = ""
+            Dim iCountTab As Integer
+            Dim StrExportTab As String = ""
 
             ' The CSV pass may have filled these same datasets already. Clearing keeps rows from
             ' being written twice.
             Barcode_Dataset1.Clear()
             BarcodeAdapter1.Fill(Barcode_Dataset1.SFTable)
-            Dim fname_1 As String = My.Settings.MyPath & "\Barcode-QTY.txt"
+            Dim fnameTab As String = My.Settings.MyPath & "\Barcode-QTY.txt"
 
             ' Same locked-file check as the CSV pass. The .txt name lets both formats sit side by
             ' side in MyPath.
-            If System.IO.File.Exists(fname_1) = True Then
+            If System.IO.File.Exists(fnameTab) = True Then
                 Try
-                    System.IO.File.Delete(fname_1)
+                    System.IO.File.Delete(fnameTab)
                 Catch ex As Exception
-                    MsgBox("Unable to open: " & fname_1 & " File may be in use.")
+                    MsgBox("Unable to open: " & fnameTab & " File may be in use.")
                     GoTo SkipBarcodeTAB
                 End Try
             End If
-            Dim sw5_1 As StreamWriter = New StreamWriter(fname_1)
+            Dim sw5Tab As StreamWriter = New StreamWriter(fnameTab)
             For Each dt As DataTable In Barcode_Dataset1.Tables
 
                 For Each dr As DataRow In dt.Rows
                     ' Tab-separated version of the quantity line. A tab inside a value would shift
                     ' the fields.
-                    StrExport_1 = dr("ITEMNUMBER") & vbTab & dr("QTY")
-                    sw5_1.WriteLine(StrExport_1)
+                    StrExportTab = dr("ITEMNUMBER") & vbTab & dr("QTY")
+                    sw5Tab.WriteLine(StrExportTab)
                 Next
             Next
 
-            sw5_1.Close()
+            sw5Tab.Close()
 ' Reached after writing or after a skip, and resets the counters for the Plus file.
 SkipBarcodeTAB:
-            StrExport_1 = ""
-            iCount_1 = 1
+            StrExportTab = ""
+            iCountTab = 1
             ' #################################################################
             ' #################### Barcode Plus File
             ' #################################################################
             dsGroup1.Clear()
             daGroup1.Fill(dsGroup1.SFTable)
 
-            fname_1 = My.Settings.MyPath & "\" & Trim(Plus.Text) & ".txt"
+            fnameTab = My.Settings.MyPath & "\" & Trim(Plus.Text) & ".txt"
 
-            If System.IO.File.Exists(fname_1) = True Then
+            If System.IO.File.Exists(fnameTab) = True Then
                 Try
-                    System.IO.File.Delete(fname_1)
+                    System.IO.File.Delete(fnameTab)
                 Catch ex As Exception
-                    MsgBox("Unable to open: " & fname_1 & " File may be in use.")
-                    GoTo Skip1_1
+                    MsgBox("Unable to open: " & fnameTab & " File may be in use.")
+                    GoTo Skip1Tab
                 End Try
             End If
-            Dim sw_1 As StreamWriter
-            sw_1 = New StreamWriter(fname_1)
+            Dim swTab As StreamWriter
+            swTab = New StreamWriter(fnameTab)
             ' Same header table and order as the CSV header, joined with tabs instead.
             If My.Settings.CreateHeaders Then
                 dsGroup1Cols.Clear()
@@ -380,16 +380,16 @@ SkipBarcodeTAB:
                 For Each dr1 As DataRow In dsGroup1Cols.SFTable
                     ' The same eighth-field rule as the CSV pass applies, with a tab as the
                     ' separator.
-                    If iCount_1 = 8 Then
-                        StrExport_1 = StrExport_1 & dr1.Item("PLUS")
+                    If iCountTab = 8 Then
+                        StrExportTab = StrExportTab & dr1.Item("PLUS")
                     Else
-                        StrExport_1 = StrExport_1 & dr1.Item("PLUS") & vbTab
+                        StrExportTab = StrExportTab & dr1.Item("PLUS") & vbTab
                     End If
-                    iCount_1 += 1
+                    iCountTab += 1
                 Next
-                sw_1.WriteLine(StrExport_1)
-                StrExport_1 = ""
-                iCount_1 = 1
+                swTab.WriteLine(StrExportTab)
+                StrExportTab = ""
+                iCountTab = 1
             End If
 
             For Each dt As DataTable In dsGroup1.Tables
@@ -398,191 +398,191 @@ SkipBarcodeTAB:
                         ' id is again left out and not counted, so tab and CSV files for the same
                         ' table have the same fields.
                         If dc.ColumnName <> "id" Then
-                            If iCount_1 = 8 Then
-                                StrExport_1 = StrExport_1 & dr.Item(dc)
+                            If iCountTab = 8 Then
+                                StrExportTab = StrExportTab & dr.Item(dc)
                             Else
-                                StrExport_1 = StrExport_1 & dr.Item(dc) & vbTab
+                                StrExportTab = StrExportTab & dr.Item(dc) & vbTab
                             End If
-                            iCount_1 += 1
+                            iCountTab += 1
                         End If
                     Next
-                    sw_1.WriteLine(StrExport_1)
-                    StrExport_1 = ""
+                    swTab.WriteLine(StrExportTab)
+                    StrExportTab = ""
                     ' Reset per row, as in the CSV pass.
-                    iCount_1 = 1
+                    iCountTab = 1
                 Next
             Next
-            sw_1.Close()
+            swTab.Close()
 ' The skip from a locked Plus .txt file lands here, before the User1 counters are reset.
-Skip1_1:
+Skip1Tab:
             ' #################################################################
             ' #################### User1 File
             ' #################################################################
-            StrExport_1 = ""
-            iCount_1 = 1
+            StrExportTab = ""
+            iCountTab = 1
             dsGroup2.Clear()
             daGroup2.Fill(dsGroup2.SFTable)
 
             ' User1 tab file, built the same way as its CSV counterpart.
-            fname_1 = My.Settings.MyPath & "\" & Trim(User1.Text) & ".txt"
+            fnameTab = My.Settings.MyPath & "\" & Trim(User1.Text) & ".txt"
 
-            If System.IO.File.Exists(fname_1) = True Then
+            If System.IO.File.Exists(fnameTab) = True Then
                 Try
-                    System.IO.File.Delete(fname_1)
+                    System.IO.File.Delete(fnameTab)
                 Catch ex As Exception
-                    MsgBox("Unable to open: " & fname_1 & " File may be in use.")
-                    GoTo Skip2_1
+                    MsgBox("Unable to open: " & fnameTab & " File may be in use.")
+                    GoTo Skip2Tab
                 End Try
             End If
-            Dim sw1_1 As StreamWriter
-            sw1_1 = New StreamWriter(fname_1)
+            Dim sw1Tab As StreamWriter
+            sw1Tab = New StreamWriter(fnameTab)
             If My.Settings.CreateHeaders Then
                 dsGroup2Cols.Clear()
                 daGroup2Cols.Fill(dsGroup2Cols.SFTable)
                 For Each dr1 As DataRow In dsGroup2Cols.SFTable
-                    If iCount_1 = 8 Then
-                        StrExport_1 = StrExport_1 & dr1.Item("PLUS")
+                    If iCountTab = 8 Then
+                        StrExportTab = StrExportTab & dr1.Item("PLUS")
                     Else
-                        StrExport_1 = StrExport_1 & dr1.Item("PLUS") & vbTab
+                        StrExportTab = StrExportTab & dr1.Item("PLUS") & vbTab
                     End If
-                    iCount_1 += 1
+                    iCountTab += 1
                 Next
-                sw1_1.WriteLine(StrExport_1)
-                StrExport_1 = ""
-                iCount_1 = 1
+                sw1Tab.WriteLine(StrExportTab)
+                StrExportTab = ""
+                iCountTab = 1
             End If
             For Each dt As DataTable In dsGroup2.Tables
                 For Each dr As DataRow In dt.Rows
                     For Each dc As DataColumn In dt.Columns
                         If dc.ColumnName <> "id" Then
-                            If iCount_1 = 8 Then
-                                StrExport_1 = StrExport_1 & dr.Item(dc)
+                            If iCountTab = 8 Then
+                                StrExportTab = StrExportTab & dr.Item(dc)
                             Else
-                                StrExport_1 = StrExport_1 & dr.Item(dc) & vbTab
+                                StrExportTab = StrExportTab & dr.Item(dc) & vbTab
                             End If
-                            iCount_1 += 1
+                            iCountTab += 1
                         End If
                     Next
-                    sw1_1.WriteLine(StrExport_1)
-                    StrExport_1 = ""
-                    iCount_1 = 1
+                    sw1Tab.WriteLine(StrExportTab)
+                    StrExportTab = ""
+                    iCountTab = 1
                 Next
             Next
-            sw1_1.Close()
+            sw1Tab.Close()
 ' The skip from a locked User1 .txt file lands here.
-Skip2_1:
+Skip2Tab:
             ' #################################################################
             ' #################### User2 File
             ' #################################################################
-            StrExport_1 = ""
-            iCount_1 = 1
+            StrExportTab = ""
+            iCountTab = 1
             dsGroup3.Clear()
             daGroup3.Fill(dsGroup3.SFTable)
 
             ' User2 tab file, built the same way as its CSV counterpart.
-            fname_1 = My.Settings.MyPath & "\" & Trim(User2.Text) & ".txt"
+            fnameTab = My.Settings.MyPath & "\" & Trim(User2.Text) & ".txt"
 
-            If System.IO.File.Exists(fname_1) = True Then
+            If System.IO.File.Exists(fnameTab) = True Then
                 Try
-                    System.IO.File.Delete(fname_1)
+                    System.IO.File.Delete(fnameTab)
                 Catch ex As Exception
-                    MsgBox("Unable to open: " & fname_1 & " File may be in use.")
-                    GoTo Skip3_1
+                    MsgBox("Unable to open: " & fnameTab & " File may be in use.")
+                    GoTo Skip3Tab
                 End Try
             End If
-            Dim sw2_1 As StreamWriter
-            sw2_1 = New StreamWriter(fname_1)
+            Dim sw2Tab As StreamWriter
+            sw2Tab = New StreamWriter(fnameTab)
             If My.Settings.CreateHeaders Then
                 dsGroup3Cols.Clear()
                 daGroup3Cols.Fill(dsGroup3Cols.SFTable)
                 For Each dr1 As DataRow In dsGroup3Cols.SFTable
-                    If iCount_1 = 8 Then
-                        StrExport_1 = StrExport_1 & dr1.Item("PLUS")
+                    If iCountTab = 8 Then
+                        StrExportTab = StrExportTab & dr1.Item("PLUS")
                     Else
-                        StrExport_1 = StrExport_1 & dr1.Item("PLUS") & vbTab
+                        StrExportTab = StrExportTab & dr1.Item("PLUS") & vbTab
                     End If
-                    iCount_1 += 1
+                    iCountTab += 1
                 Next
-                sw2_1.WriteLine(StrExport_1)
-                StrExport_1 = ""
-                iCount_1 = 1
+                sw2Tab.WriteLine(StrExportTab)
+                StrExportTab = ""
+                iCountTab = 1
             End If
             For Each dt As DataTable In dsGroup3.Tables
                 For Each dr As DataRow In dt.Rows
                     For Each dc As DataColumn In dt.Columns
                         If dc.ColumnName <> "id" Then
-                            If iCount_1 = 8 Then
-                                StrExport_1 = StrExport_1 & dr.Item(dc)
+                            If iCountTab = 8 Then
+                                StrExportTab = StrExportTab & dr.Item(dc)
                             Else
-                                StrExport_1 = StrExport_1 & dr.Item(dc) & vbTab
+                                StrExportTab = StrExportTab & dr.Item(dc) & vbTab
                             End If
-                            iCount_1 += 1
+                            iCountTab += 1
                         End If
                     Next
-                    sw2_1.WriteLine(StrExport_1)
-                    StrExport_1 = ""
-                    iCount_1 = 1
+                    sw2Tab.WriteLine(StrExportTab)
+                    StrExportTab = ""
+                    iCountTab = 1
                 Next
             Next
-            sw2_1.Close()
+            sw2Tab.Close()
 ' The skip from a locked User2 .txt file lands here.
-Skip3_1:
+Skip3Tab:
             ' #################################################################
             ' #################### User3 File
             ' #################################################################
-            StrExport_1 = ""
-            iCount_1 = 1
+            StrExportTab = ""
+            iCountTab = 1
             dsGroup4.Clear()
             daGroup4.Fill(dsGroup4.SFTable)
 
             ' User3 tab file, built the same way as its CSV counterpart.
-            fname_1 = My.Settings.MyPath & "\" & Trim(User3.Text) & ".txt"
+            fnameTab = My.Settings.MyPath & "\" & Trim(User3.Text) & ".txt"
 
-            If System.IO.File.Exists(fname_1) = True Then
+            If System.IO.File.Exists(fnameTab) = True Then
                 Try
-                    System.IO.File.Delete(fname_1)
+                    System.IO.File.Delete(fnameTab)
                 Catch ex As Exception
-                    MsgBox("Unable to open: " & fname_1 & " File may be in use.")
-                    GoTo Skip4_1
+                    MsgBox("Unable to open: " & fnameTab & " File may be in use.")
+                    GoTo Skip4Tab
                 End Try
             End If
-            Dim sw3_1 As StreamWriter
-            sw3_1 = New StreamWriter(fname_1)
+            Dim sw3Tab As StreamWriter
+            sw3Tab = New StreamWriter(fnameTab)
             If My.Settings.CreateHeaders Then
                 dsGroup4Cols.Clear()
                 daGroup4Cols.Fill(dsGroup4Cols.SFTable)
                 For Each dr1 As DataRow In dsGroup4Cols.SFTable
-                    If iCount_1 = 8 Then
-                        StrExport_1 = StrExport_1 & dr1.Item("PLUS")
+                    If iCountTab = 8 Then
+                        StrExportTab = StrExportTab & dr1.Item("PLUS")
                     Else
-                        StrExport_1 = StrExport_1 & dr1.Item("PLUS") & vbTab
+                        StrExportTab = StrExportTab & dr1.Item("PLUS") & vbTab
                     End If
-                    iCount_1 += 1
+                    iCountTab += 1
                 Next
-                sw3_1.WriteLine(StrExport_1)
-                StrExport_1 = ""
-                iCount_1 = 1
+                sw3Tab.WriteLine(StrExportTab)
+                StrExportTab = ""
+                iCountTab = 1
             End If
             For Each dt As DataTable In dsGroup4.Tables
                 For Each dr As DataRow In dt.Rows
                     For Each dc As DataColumn In dt.Columns
                         If dc.ColumnName <> "id" Then
-                            If iCount_1 = 8 Then
-                                StrExport_1 = StrExport_1 & dr.Item(dc)
+                            If iCountTab = 8 Then
+                                StrExportTab = StrExportTab & dr.Item(dc)
                             Else
-                                StrExport_1 = StrExport_1 & dr.Item(dc) & vbTab
+                                StrExportTab = StrExportTab & dr.Item(dc) & vbTab
                             End If
-                            iCount_1 += 1
+                            iCountTab += 1
                         End If
                     Next
-                    sw3_1.WriteLine(StrExport_1)
-                    StrExport_1 = ""
-                    iCount_1 = 1
+                    sw3Tab.WriteLine(StrExportTab)
+                    StrExportTab = ""
+                    iCountTab = 1
                 Next
             Next
-            sw3_1.Close()
+            sw3Tab.Close()
 ' The skip from a locked User3 .txt file lands here and ends the tab pass.
-Skip4_1:
+Skip4Tab:
         Catch ex As Exception
             ' A failure anywhere outside the delete checks lands here, whether in a copy, a Fill
             ' or opening a writer. Files later in the sequence are then not written, and a file
