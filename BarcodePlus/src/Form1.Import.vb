@@ -17,33 +17,31 @@ Partial Friend Class Form1
         Public Sub New(ByVal owner As Control)
             ' Win32 menu calls read cbSize to know which structure layout they were given, so it
             ' must be the marshaled size.
-            cbSize = Marshal.SizeOf(GetType(Form1.MENUINFO))
+            cbSize = Marshal.SizeOf(GetType(MENUINFO))
         End Sub
 
     End Structure
 
     ''' <summary>
-    ''' Returns the name before the last dot. For "a.b.pdb" the dots at 2 and 4 leave i2 = 5, so Mid
+    ''' Returns the name before the last dot. For "a.b.pdb" the dots at 2 and 4 leave StartPos = 5, so Mid
     ''' takes 3 characters, giving "a.b". A name with no dot is returned whole.
     ''' </summary>
     Private Function GetFileNameNoSuffix(ByRef FileName As String) As String
-        Dim s As String
-        Dim i As Integer
-        Dim i2 As Integer
-        Dim i3 As Integer
-        s = ""
-        i2 = 1
-        i3 = 1
-        i = Len(FileName)
-        Do While i3 > 0
-            i3 = InStr(i2, FileName, ".")
-            If i3 = 0 Then
-                s = If(i2 = 1, FileName, Mid(FileName, 1, i2 - 2))
+        Dim Result As String
+        Dim StartPos As Integer
+        Dim DotPos As Integer
+        Result = ""
+        StartPos = 1
+        DotPos = 1
+        Do While DotPos > 0
+            DotPos = InStr(StartPos, FileName, ".")
+            If DotPos = 0 Then
+                Result = If(StartPos = 1, FileName, Mid(FileName, 1, StartPos - 2))
             Else
-                i2 = i3 + 1
+                StartPos = DotPos + 1
             End If
         Loop
-        GetFileNameNoSuffix = s
+        GetFileNameNoSuffix = Result
     End Function
 
     Public Function SFConvertPDB(ByRef strConvertType As String, ByRef strDBFilename As String, ByRef blReadOnly As Boolean) As Integer
@@ -74,7 +72,7 @@ Partial Friend Class Form1
     ''' </summary>
     Public Function ExecCmd(ByRef cmdline As String) As Integer
 
-        Dim myProcess As New Process()
+        Dim myProcess As Process
         Dim intExitCode As Integer
 
         intExitCode = -1
@@ -202,7 +200,7 @@ Partial Friend Class Form1
         Try
             i = 0
 
-            ' Each row is set to i and then raised by one more in OnRowUpdated when Rows.Add fires
+            ' Each row is set to i and then raised by one more in OnImportRowChanged when Rows.Add fires
             ' RowChanged, so the last of 5 rows ends at 5, the Maximum the caller set.
             For Each drImport In dtImport.Rows
 
@@ -234,7 +232,7 @@ Partial Friend Class Form1
 
     End Sub
 
-    Private Shared Sub OnRowUpdated(ByVal sender As Object, ByVal args As DataRowChangeEventArgs)
+    Private Shared Sub OnImportRowChanged(ByVal sender As Object, ByVal args As DataRowChangeEventArgs)
 
         ' Shared, so it goes through the default Form1 instance.
         Form1.ProgressBar1.Value += 1
@@ -248,18 +246,18 @@ Partial Friend Class Form1
     ''' </summary>
     Private Function Import_Data(ByVal GroupName As String, ByVal GroupID As Integer) As Boolean
 
-        Dim ImportData As New ImportForm
+        Dim ImportDialog As New ImportForm
         Dim dataImport As New ImportDataSet.SFTableDataTable
 
         Try
-            ImportData.ImportGroupID = GroupID
-            ImportData.ImportGroupName = GroupName
+            ImportDialog.ImportGroupID = GroupID
+            ImportDialog.ImportGroupName = GroupName
 
-            ImportData.ImportDataSet = dataImport
+            ImportDialog.ImportDataSet = dataImport
 
-            ImportData.ShowDialog(Me)
+            ImportDialog.ShowDialog(Me)
             ' A form shown with ShowDialog is only hidden on closing; SaveData stays readable.
-            ImportData.Dispose()
+            ImportDialog.Dispose()
             ' The dialog keeps its options in the settings. Configure shows the same options and
             ' save_app_settings reads them back from there, so they are shown again here: Mono's
             ' bindings do not follow a setting changed elsewhere, and chkRemoveQuotes has none.
@@ -269,7 +267,7 @@ Partial Friend Class Form1
             chkRemoveQuotes.Checked = My.Settings.RemoveQuotes
             txtImportMap.Text = My.Settings.ImportMap
 
-            If ImportData.SaveData = True Then
+            If ImportDialog.SaveData = True Then
 
 
                 Select Case GroupID
@@ -277,7 +275,7 @@ Partial Friend Class Form1
 
                         ' The handler is attached only for the merge and update and is removed
                         ' right after, so the progress bar counts rows of this import only.
-                        AddHandler dsGroup1.SFTable.RowChanged, AddressOf OnRowUpdated
+                        AddHandler dsGroup1.SFTable.RowChanged, AddressOf OnImportRowChanged
                         ProgressBar1.Maximum = dataImport.Rows.Count
                         ' Group 1 unbinds the grid during the merge so it is not redrawn for every
                         ' added row. The grid is bound again after the update.
@@ -296,13 +294,13 @@ Partial Friend Class Form1
                             daGroup1.Update(dsGroup1.SFTable)                          'perform update
                         End If
 
-                        RemoveHandler dsGroup1.SFTable.RowChanged, AddressOf OnRowUpdated
+                        RemoveHandler dsGroup1.SFTable.RowChanged, AddressOf OnImportRowChanged
                         ProgressBar1.Value = 0
                         dgData.DataSource = dsGroup1
 
                     Case 2
 
-                        AddHandler dsGroup2.SFTable.RowChanged, AddressOf OnRowUpdated
+                        AddHandler dsGroup2.SFTable.RowChanged, AddressOf OnImportRowChanged
                         ProgressBar1.Maximum = dataImport.Rows.Count
 
                         If My.Settings.ImportOverwrite Then
@@ -315,12 +313,12 @@ Partial Friend Class Form1
                             daGroup2.Update(dsGroup2.SFTable)                          'perform update
                         End If
 
-                        RemoveHandler dsGroup2.SFTable.RowChanged, AddressOf OnRowUpdated
+                        RemoveHandler dsGroup2.SFTable.RowChanged, AddressOf OnImportRowChanged
                         ProgressBar1.Value = 0
 
                     Case 3
 
-                        AddHandler dsGroup3.SFTable.RowChanged, AddressOf OnRowUpdated
+                        AddHandler dsGroup3.SFTable.RowChanged, AddressOf OnImportRowChanged
                         ProgressBar1.Maximum = dataImport.Rows.Count
 
                         If My.Settings.ImportOverwrite Then
@@ -333,12 +331,12 @@ Partial Friend Class Form1
                             daGroup3.Update(dsGroup3.SFTable)                          'perform update
                         End If
 
-                        RemoveHandler dsGroup3.SFTable.RowChanged, AddressOf OnRowUpdated
+                        RemoveHandler dsGroup3.SFTable.RowChanged, AddressOf OnImportRowChanged
                         ProgressBar1.Value = 0
 
                     Case 4
 
-                        AddHandler dsGroup4.SFTable.RowChanged, AddressOf OnRowUpdated
+                        AddHandler dsGroup4.SFTable.RowChanged, AddressOf OnImportRowChanged
                         ProgressBar1.Maximum = dataImport.Rows.Count
 
                         If My.Settings.ImportOverwrite Then
@@ -351,7 +349,7 @@ Partial Friend Class Form1
                             daGroup4.Update(dsGroup4.SFTable)                          'perform update
                         End If
 
-                        RemoveHandler dsGroup4.SFTable.RowChanged, AddressOf OnRowUpdated
+                        RemoveHandler dsGroup4.SFTable.RowChanged, AddressOf OnImportRowChanged
                         ProgressBar1.Value = 0
 
                 End Select
@@ -370,10 +368,10 @@ Partial Friend Class Form1
             ' A failed merge or update is undone as a finished one ends: the row counter is
             ' detached, the rows not saved are dropped, and the view that group 1 unbound is
             ' shown again.
-            RemoveHandler dsGroup1.SFTable.RowChanged, AddressOf OnRowUpdated
-            RemoveHandler dsGroup2.SFTable.RowChanged, AddressOf OnRowUpdated
-            RemoveHandler dsGroup3.SFTable.RowChanged, AddressOf OnRowUpdated
-            RemoveHandler dsGroup4.SFTable.RowChanged, AddressOf OnRowUpdated
+            RemoveHandler dsGroup1.SFTable.RowChanged, AddressOf OnImportRowChanged
+            RemoveHandler dsGroup2.SFTable.RowChanged, AddressOf OnImportRowChanged
+            RemoveHandler dsGroup3.SFTable.RowChanged, AddressOf OnImportRowChanged
+            RemoveHandler dsGroup4.SFTable.RowChanged, AddressOf OnImportRowChanged
             ProgressBar1.Value = 0
             Load_DataSets()
             If GroupID = 1 Then TabControl1_SelectedIndexChanged(Me, EventArgs.Empty)
