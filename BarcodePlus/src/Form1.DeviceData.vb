@@ -9,8 +9,6 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Friend Class Form1
     Inherits System.Windows.Forms.Form
 
-    'the following are the data sets and adapters user by the PDA.
-
 #Region "     Synch PDA to Desktop"
 
     ''' <summary>
@@ -19,11 +17,10 @@ Partial Friend Class Form1
     ''' New keys are only queued in dsData.
     ''' </summary>
     Private Sub Update_Data(ByRef dsData As DataSet, ByRef dtImport As DataTable)
-        Dim i As Integer
         Dim drCurrent As DataRow   'current row holding data to get id from
         Dim drNew As DataRow
 
-        Dim strTemp As String 'holds data
+        Dim strKey As String 'ITEMNUMBER or PLUS1 of the row
         Dim strQuery As String
         Dim da As OleDbDataAdapter
         Dim dt As DataTable
@@ -31,7 +28,6 @@ Partial Friend Class Form1
         Dim cn As OleDbConnection
 
         Try
-            i = 0
             For Each drCurrent In dtImport.Rows
 
                 If dtImport.TableName = "dtBarcode" Then
@@ -39,14 +35,14 @@ Partial Friend Class Form1
                     If IsDBNull(drCurrent("ITEMNUMBER")) Then
                         ' A null key is looked up as "0", but a new row copies the original value,
                         ' so it is stored as null.
-                        strTemp = "0"
+                        strKey = "0"
                     Else
-                        strTemp = drCurrent("ITEMNUMBER")
+                        strKey = drCurrent("ITEMNUMBER")
                     End If
                     dt = New DataTable()
 
                     da = New OleDbDataAdapter("SELECT * FROM SFTable WHERE ITEMNUMBER = ?", BarcodeAdapter1.Connection.ConnectionString)
-                    da.SelectCommand.Parameters.AddWithValue("ITEMNUMBER", strTemp)
+                    da.SelectCommand.Parameters.AddWithValue("ITEMNUMBER", strKey)
                     cn = New OleDbConnection(BarcodeAdapter1.Connection.ConnectionString)
                     cmd = New OleDbCommand()
 
@@ -61,7 +57,7 @@ Partial Friend Class Form1
                         ' OleDb binds ? parameters by position, not by name, so these calls must
                         ' stay in placeholder order: QTY first, then ITEMNUMBER.
                         cmd.Parameters.AddWithValue("QTY", drCurrent("QTY").ToString())
-                        cmd.Parameters.AddWithValue("ITEMNUMBER", strTemp)
+                        cmd.Parameters.AddWithValue("ITEMNUMBER", strKey)
                         cn.Open()
                         cmd.ExecuteNonQuery()
                         cn.Close()
@@ -84,9 +80,9 @@ Partial Friend Class Form1
 
                 Else
                     If IsDBNull(drCurrent("PLUS1")) Then
-                        strTemp = "0"
+                        strKey = "0"
                     Else
-                        strTemp = drCurrent("PLUS1")
+                        strKey = drCurrent("PLUS1")
                     End If
 
                     Dim strCN As String = ""
@@ -108,7 +104,7 @@ Partial Friend Class Form1
 
                     'this compares the data to existing data to be sure there will be no duplicates
                     da = New OleDbDataAdapter("SELECT * FROM SFTable WHERE PLUS1 = ?", strCN)
-                    da.SelectCommand.Parameters.AddWithValue("PLUS1", strTemp)
+                    da.SelectCommand.Parameters.AddWithValue("PLUS1", strKey)
                     dt = New DataTable()
                     da.Fill(dt)
 
@@ -123,7 +119,7 @@ Partial Friend Class Form1
                         For Each strCol As String In New String() {"PLUS2", "PLUS3", "PLUS4", "PLUS5", "PLUS6", "PLUS7", "PLUS8"}
                             cmd.Parameters.AddWithValue(strCol, drCurrent(strCol).ToString())
                         Next
-                        cmd.Parameters.AddWithValue("PLUS1", strTemp)
+                        cmd.Parameters.AddWithValue("PLUS1", strKey)
                         cn.Open()
                         cmd.ExecuteNonQuery()
                         cn.Close()
@@ -168,12 +164,10 @@ Partial Friend Class Form1
     ''' Update runs; a row that fails goes on to the caller, which then saves none of them.
     ''' </summary>
     Private Sub Merge_Device_Data(ByRef dsData As DataSet, ByRef dtImport As DataTable)
-        Dim i As Integer
         Dim drCurrent As DataRow   'current row holding data to get id from
         Dim drNew As DataRow
 
         Try
-            i = 0
             For Each drCurrent In dtImport.Rows
                 drNew = dsData.Tables(0).NewRow()
 
@@ -207,11 +201,9 @@ Partial Friend Class Form1
     ''' "SFTable".
     ''' </summary>
     Private Sub Merge_Desktop_Data(ByRef dsData As DataSet, ByRef dtImport As DataTable)
-        Dim i As Integer
         Dim drCurrent As DataRow   'current row holding data to get id from
         Dim drNew As DataRow
         Try
-            i = 0
             For Each drCurrent In dsData.Tables("SFTable").Rows
                 drNew = dtImport.NewRow()
                 If dtImport.TableName = "dtBarcode" Then
@@ -353,7 +345,7 @@ ErrorHandl:
 
             lblStatus.Text = "Receiving " & UCase(GetFileNameNoSuffix(GetFileName(strFilename))) & " from Scanner to PC"
             lblStatus.Refresh()
-            ' Convert the SFTable file (in PDB format) to DB table on PC with no centisecs
+            ' Convert the DB table on PC to its SFTable file (in PDB format)
             rStatus = SFConvertPDB("-PCtoPDB", strFilename, False)
             ' A nonzero status from any step aborts the later steps. The device file is fetched
             ' only after the PC to PDB conversion succeeds.

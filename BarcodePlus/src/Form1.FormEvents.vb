@@ -32,7 +32,7 @@ Partial Friend Class Form1
         Dim info As New MENUINFO(Me)
 
         'The fMask MUST be set to MIM_BACKGROUND
-        info.fMask = 2
+        info.fMask = MIM_BACKGROUND
         info.hbrBack = BarBrush
 
         'Explanation of the API: http://msdn.microsoft.com/library/default.asp?url=/library/en-us/winui/winui/windowsuserinterface/resources/menus/usingmenus.asp

@@ -132,7 +132,7 @@ Partial Friend Class Form1
         ' Setting this flag turns on the HotSyncStatus chain for the duration of the flush.
         Synchronizing = True
 
-        Dim MyInt As Integer = CInt(SF_FlushCommandQueue("Barcode+ Synchronization"))
+        SF_FlushCommandQueue("Barcode+ Synchronization")
         Synchronizing = False
         If chkUpload.Checked Then
             lblStatus.Text = "Finished Sending Scanner Data"
@@ -143,7 +143,7 @@ Partial Friend Class Form1
 
         Exit Sub
 MyError:
-        MyInt = MsgBox("Cannot open " & GetList(FileCntr) & vbCrLf & "Transfer aborted.", MsgBoxStyle.Critical, "Barcode+")
+        MsgBox("Cannot open " & GetList(FileCntr) & vbCrLf & "Transfer aborted.", MsgBoxStyle.Critical, "Barcode+")
     End Sub
     Public Sub mySendFilesPalm()
         ' With GettingFiles False, the HotSyncStatus chain stops after TitleInfo (state 16) and
@@ -183,12 +183,12 @@ MyError:
             FileClose(2)
 
             Synchronizing = True
-            Dim MyInt As Integer = CInt(SF_FlushCommandQueue("Scanner Synchronization..."))
+            SF_FlushCommandQueue("Scanner Synchronization...")
 
             Synchronizing = False
 
         Catch ex As Exception
-            Dim MyInt As Integer = MsgBox("Cannot open " & SendList(FileCntr) & vbCrLf & "Transfer aborted.", MsgBoxStyle.Critical, "Barcode+")
+            MsgBox("Cannot open " & SendList(FileCntr) & vbCrLf & "Transfer aborted.", MsgBoxStyle.Critical, "Barcode+")
             ReportErrors("Main", "MySendTablesPalm", ex.Message & " " & ex.StackTrace)
         End Try
     End Sub
@@ -405,7 +405,6 @@ MyError:
             ' The tables are cleared before merging so that device rows and desktop rows are not
             ' mixed in the upload.
             dtBarcode.Clear()
-            dtBarcodePlus.Clear()
             dtBarcodePlus.Clear()
             dtUser1.Clear()
             dtUser2.Clear()

@@ -153,14 +153,14 @@ Partial Friend Class Form1
             ' MyDataFolder & "version.txt".
             If Not FolderExists(MyDataFolder) Then
                 Directory.CreateDirectory(MyDataFolder)
-                ' Source ends with a backslash so that source & file2.Name forms a full path.
+                ' Source ends with a backslash so that source & entry.Name forms a full path.
                 dim source as string = system.windows.forms.application.startuppath & "\Database\"
-                dim dirTo as DirectoryInfo = new DirectoryInfo(source)
-                dim file2 as FileSystemInfo
+                dim sourceDir as DirectoryInfo = new DirectoryInfo(source)
+                dim entry as FileSystemInfo
                 ' The Database folder must hold only files. GetFileSystemInfos also returns
                 ' subfolders, and File.Copy throws on those.
-                for each file2 in dirTo.GetFileSystemInfos()
-                    system.io.file.Copy(source & file2.Name, MyDataFolder & file2.Name)
+                for each entry in sourceDir.GetFileSystemInfos()
+                    system.io.file.Copy(source & entry.Name, MyDataFolder & entry.Name)
                 next    
             Else
                 ' The folder is seeded again when version.txt is absent, so version.txt marks a
@@ -168,10 +168,10 @@ Partial Friend Class Form1
                 ' leaves it, is kept; only the missing ones are copied.
                 If Not FileExists(MyDataFolder & "version.txt") Then
                     dim source as string = system.windows.forms.application.startuppath & "\Database\"
-                    dim dirTo as DirectoryInfo = new DirectoryInfo(source)
-                    dim file2 as FileSystemInfo
-                    for each file2 in dirTo.GetFileSystemInfos()
-                        If Not FileExists(MyDataFolder & file2.Name) Then system.io.file.Copy(source & file2.Name, MyDataFolder & file2.Name)
+                    dim sourceDir as DirectoryInfo = new DirectoryInfo(source)
+                    dim entry as FileSystemInfo
+                    for each entry in sourceDir.GetFileSystemInfos()
+                        If Not FileExists(MyDataFolder & entry.Name) Then system.io.file.Copy(source & entry.Name, MyDataFolder & entry.Name)
                     next    
                 End If
             End If
@@ -264,13 +264,13 @@ Partial Friend Class Form1
             ' this style and shows the raw columns.
             ts1.MappingName = "SFTable"
             ts1.AllowSorting = False
-            Dim bcSpinCol As New DataGridTextBoxColumn
+            Dim NameCol As New DataGridTextBoxColumn
             ' All four column tables keep the field name in a column called "Plus", so every
             ' group's style maps that same name.
-            bcSpinCol.MappingName = "Plus"
-            bcSpinCol.HeaderText = "Name"
-            bcSpinCol.Width = 132
-            ts1.GridColumnStyles.Add(bcSpinCol)
+            NameCol.MappingName = "Plus"
+            NameCol.HeaderText = "Name"
+            NameCol.Width = 132
+            ts1.GridColumnStyles.Add(NameCol)
             Dim WidthCol As New DataGridTextBoxColumn
             WidthCol.MappingName = "Width"
             WidthCol.HeaderText = "Width"
@@ -295,11 +295,11 @@ Partial Friend Class Form1
             Dim ts2 As New DataGridTableStyle
             ts2.MappingName = "SFTable"
             ts2.AllowSorting = False
-            Dim bcSpinCol2 As New DataGridTextBoxColumn
-            bcSpinCol2.MappingName = "Plus"
-            bcSpinCol2.HeaderText = "Name"
-            bcSpinCol2.Width = 132
-            ts2.GridColumnStyles.Add(bcSpinCol2)
+            Dim NameCol2 As New DataGridTextBoxColumn
+            NameCol2.MappingName = "Plus"
+            NameCol2.HeaderText = "Name"
+            NameCol2.Width = 132
+            ts2.GridColumnStyles.Add(NameCol2)
             Dim WidthCol2 As New DataGridTextBoxColumn
             WidthCol2.MappingName = "Width"
             WidthCol2.HeaderText = "Width"
@@ -318,11 +318,11 @@ Partial Friend Class Form1
             Dim ts3 As New DataGridTableStyle
             ts3.MappingName = "SFTable"
             ts3.AllowSorting = False
-            Dim bcSpinCol3 As New DataGridTextBoxColumn
-            bcSpinCol3.MappingName = "Plus"
-            bcSpinCol3.HeaderText = "Name"
-            bcSpinCol3.Width = 132
-            ts3.GridColumnStyles.Add(bcSpinCol3)
+            Dim NameCol3 As New DataGridTextBoxColumn
+            NameCol3.MappingName = "Plus"
+            NameCol3.HeaderText = "Name"
+            NameCol3.Width = 132
+            ts3.GridColumnStyles.Add(NameCol3)
             Dim WidthCol3 As New DataGridTextBoxColumn
             WidthCol3.MappingName = "Width"
             WidthCol3.HeaderText = "Width"
@@ -341,11 +341,11 @@ Partial Friend Class Form1
             Dim ts4 As New DataGridTableStyle
             ts4.MappingName = "SFTable"
             ts4.AllowSorting = False
-            Dim bcSpinCol4 As New DataGridTextBoxColumn
-            bcSpinCol4.MappingName = "Plus"
-            bcSpinCol4.HeaderText = "Name"
-            bcSpinCol4.Width = 132
-            ts4.GridColumnStyles.Add(bcSpinCol4)
+            Dim NameCol4 As New DataGridTextBoxColumn
+            NameCol4.MappingName = "Plus"
+            NameCol4.HeaderText = "Name"
+            NameCol4.Width = 132
+            ts4.GridColumnStyles.Add(NameCol4)
             Dim WidthCol4 As New DataGridTextBoxColumn
             WidthCol4.MappingName = "Width"
             WidthCol4.HeaderText = "Width"
