@@ -27,16 +27,16 @@ Public Class Form2
                 Dim FileToUploadCSV As String = DlgImportCSV.FileName
                 Dim csvFileName As String = Path.GetFileName(FileToUploadCSV)
 
-                Dim csvpath As String
+                Dim csvConnectionString As String
 
                 If DlgImportCSV.FileNames.Length > 0 Then
                     ' The text driver treats the file's folder as the database and each file in it
                     ' as a table. So the folder goes in Dbq and the file name is the table in the
                     ' query.
-                    csvpath = "Driver={Microsoft Text Driver (*.txt; *.csv)}; " & "Dbq=" & _
+                    csvConnectionString = "Driver={Microsoft Text Driver (*.txt; *.csv)}; " & "Dbq=" & _
                     Path.GetDirectoryName(FileToUploadCSV) & "; Extensions=csv,txt "
 
-                    Dim csvCn As New OdbcConnection(csvpath)
+                    Dim csvCn As New OdbcConnection(csvConnectionString)
                     Dim csvDa As New OdbcDataAdapter("SELECT * FROM [" & csvFileName & "]", csvCn)
                     Dim csvDs As New DataSet
 

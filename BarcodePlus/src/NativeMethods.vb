@@ -81,7 +81,7 @@ Friend Module NativeMethods
 
     <DllImportAttribute("CeRemote.dll", EntryPoint:="_CeFileExists@4", SetLastError:=True, CharSet:=CharSet.Ansi, _
     ExactSpelling:=True)> _
-    Public Function SF_PPCFileExists(<MarshalAs(UnmanagedType.VBByRefStr)> ByRef strDirPath As String) As Boolean
+    Public Function SF_PPCFileExists(<MarshalAs(UnmanagedType.VBByRefStr)> ByRef strFilePath As String) As Boolean
     End Function
 
     ''' <summary>

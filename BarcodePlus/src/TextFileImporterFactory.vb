@@ -3,7 +3,7 @@ Public Class TextFileImporterFactory
     ''' <summary>
     ''' The parser is chosen from the Delimiter setting, not the file's extension or content.
     ''' </summary>
-    Public Function CreateTextFileImporter(ByVal FilePath As String, ByVal data As DataTable, ByVal TempMap As String, ByVal firstten As Boolean) As TextFileImporter
+    Public Function CreateTextFileImporter(ByVal FilePath As String, ByVal data As DataTable, ByVal MapText As String, ByVal firstten As Boolean) As TextFileImporter
 
         ' Len of Nothing is 0, so a null path also throws here.
         If Len(FilePath) = 0 Then
@@ -11,13 +11,13 @@ Public Class TextFileImporterFactory
         End If
 
         If My.Settings.Delimiter = "," Then
-            Return New CSVFileImporter(data, FilePath, TempMap, firstten)
+            Return New CSVFileImporter(data, FilePath, MapText, firstten)
         ElseIf My.Settings.Delimiter = "Tab" Then
-            Return New TabFileImporter(data, FilePath, TempMap, firstten)
+            Return New TabFileImporter(data, FilePath, MapText, firstten)
         ElseIf My.Settings.Delimiter = ";" Then
-            Return New SemiColonFileImporter(data, FilePath, TempMap, firstten)
+            Return New SemiColonFileImporter(data, FilePath, MapText, firstten)
         ElseIf My.Settings.Delimiter = "|" Then
-            Return New PipeFileImporter(data, FilePath, TempMap, firstten)
+            Return New PipeFileImporter(data, FilePath, MapText, firstten)
         Else
             ' Any other setting value, including an empty one, ends here.
             Throw New ApplicationException("File type not supported")

@@ -258,7 +258,7 @@ Public Class User2DataSet
 
         ' Comparison happens only when the set already holds schemas under this target
         ' namespace. Otherwise the schema is added straight away.
-        If (xs.Contains(dsSchema.TargetNamespace) = True) Then
+        If xs.Contains(dsSchema.TargetNamespace) Then
             Dim s1 As System.IO.MemoryStream = New System.IO.MemoryStream()
             Dim s2 As System.IO.MemoryStream = New System.IO.MemoryStream()
             Try

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Protocol, Provides Info in the form of Description.
+''' One validation problem: its Description and its severity.
 ''' </summary>
 Public Class ValidationIssue
 #Region "Enums"

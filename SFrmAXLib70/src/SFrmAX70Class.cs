@@ -38,8 +38,7 @@ namespace SFrmAXLib70
         public virtual extern int HsGetNextUser(ref int HotSyncUserId, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] ref string HotSyncUserName, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] ref string HotSyncSubDir, ref int fInstalled);
 
         /// <summary>
-        /// Looks up a single user by id without disturbing any walk started by HsGetFirstUser only
-        /// if the control keeps them apart.
+        /// Looks up a single user by id.
         /// </summary>
         [System.Runtime.InteropServices.DispId(10)]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]

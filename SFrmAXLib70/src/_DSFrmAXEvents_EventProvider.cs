@@ -47,9 +47,9 @@ namespace SFrmAXLib70
         private void Init()
         {
             IConnectionPoint ppCP = null;
-            Guid gUID = new Guid(new byte[] { 0x65, 0xed, 0x2d, 0xa5, 0, 0x8a, 0xe1, 70, 0xbb, 0x89, 0x7b, 0x9d, 250, 0x8d, 180, 0x95 });
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref gUID, out ppCP);
-            this.m_ConnectionPoint = (IConnectionPoint) ppCP;
+            Guid eventsIid = new Guid(new byte[] { 0x65, 0xed, 0x2d, 0xa5, 0, 0x8a, 0xe1, 70, 0xbb, 0x89, 0x7b, 0x9d, 250, 0x8d, 180, 0x95 });
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsIid, out ppCP);
+            this.m_ConnectionPoint = ppCP;
             this.m_aEventSinkHelpers = new ArrayList();
         }
 

@@ -13,11 +13,11 @@ namespace SFrmAXLib70
         /// Called by the control when it raises the event; forwards both codes unchanged to the
         /// managed handler.
         /// </summary>
-        public void HotSyncStatus(int a, int b)
+        public void HotSyncStatus(int StatusCode, int Param)
         {
             if (m_HotSyncStatusDelegate != null)
             {
-                m_HotSyncStatusDelegate(a, b);
+                m_HotSyncStatusDelegate(StatusCode, Param);
             }
         }
 
