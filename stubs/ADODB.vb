@@ -17,6 +17,12 @@ Namespace Global.ADODB
         adLockOptimistic = 3
     End Enum
 
+    Public Enum DataTypeEnum
+        adDouble = 5
+        adBoolean = 11
+        adVarWChar = 202
+    End Enum
+
     ''' <summary>
     ''' ConnectionString holds the file's path, or a Jet connection string.
     ''' </summary>
@@ -45,8 +51,8 @@ Namespace Global.ADODB
 
     Public Class Field
         Public Name As String
-        ''' <summary>ADO's type code: 11 adBoolean, 5 adDouble, 202 adVarWChar for the rest.</summary>
-        Public Type As Integer
+        ''' <summary>ADO's type code: adBoolean, adDouble, or adVarWChar for the rest.</summary>
+        Public Type As DataTypeEnum
         Public Value As Object
     End Class
 
@@ -70,7 +76,7 @@ Namespace Global.ADODB
             EOF = Not Reader.Read()
             For i As Integer = 0 To Fields.Count - 1
                 Dim t As System.Type = Reader.GetFieldType(i)
-                Fields(i).Type = If(t Is GetType(Boolean), 11, If(t Is GetType(Double), 5, 202))
+                Fields(i).Type = If(t Is GetType(Boolean), DataTypeEnum.adBoolean, If(t Is GetType(Double), DataTypeEnum.adDouble, DataTypeEnum.adVarWChar))
                 Fields(i).Value = If(EOF, Nothing, Reader.GetValue(i))
             Next
         End Sub

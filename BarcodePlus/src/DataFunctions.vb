@@ -100,13 +100,13 @@ Module DataFunctions
                     Field.ColumnName = Statement.Fields(intCounter).Name
                 End If
 
-                ' ADO type codes: 11 is adBoolean and 5 is adDouble. Every other type, dates and
-                ' integers included, becomes a string column.
+                ' Every ADO type other than adBoolean and adDouble, dates and integers included,
+                ' becomes a string column.
                 Select Case Statement.Fields(intCounter).Type
-                    Case 11
+                    Case ADODB.DataTypeEnum.adBoolean
                         Field.DataType = System.Type.GetType("System.Boolean")
 
-                    Case 5
+                    Case ADODB.DataTypeEnum.adDouble
                         Field.DataType = System.Type.GetType("System.Double")
 
                     Case Else
