@@ -23,8 +23,8 @@ Partial Friend Class Form1
     End Structure
 
     ''' <summary>
-    ''' Returns the name before the last dot. For "a.b.pdb" the dots at 2 and 4 leave StartPos = 5, so Mid
-    ''' takes 3 characters, giving "a.b". A name with no dot is returned whole.
+    ''' Returns the name before the last dot. For "a.b.pdb" the dots at 2 and 4 leave StartPos = 5,
+    ''' so Mid takes 3 characters, giving "a.b". A name with no dot is returned whole.
     ''' </summary>
     Private Function GetFileNameNoSuffix(ByRef FileName As String) As String
         Dim Result As String

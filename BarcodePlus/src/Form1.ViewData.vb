@@ -295,8 +295,8 @@ Partial Friend Class Form1
     ''' including an empty one, opens Barcode-QTY.txt from the data folder.
     ''' </summary>
     Private Sub btnTab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTab.Click
-        ' filePath starts empty, so the message still builds if the failure happens before the path is
-        ' set.
+        ' filePath starts empty, so the message still builds if the failure happens before the
+        ' path is set.
         Dim filePath As String = ""
         Dim FileName As String
         If myGroup = "Group1" Then FileName = Trim(Plus.Text)
